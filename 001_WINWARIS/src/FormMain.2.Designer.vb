@@ -1,0 +1,54 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UjiKasusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LLProcess1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLProcess2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LLProcess3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents CustomPanel1 As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents cpnBottom As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents CustomPanel3 As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents CustomPanel4 As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbMasterUjiKasus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tspHelp As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents TentangFaraidhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TentangAplikasiFASToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TentangPembuatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UcapanTerimaKasihToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cpnTop As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents btProcess As System.Windows.Forms.Button
+    Friend WithEvents cbbSubCase As System.Windows.Forms.ComboBox
+    Friend WithEvents btToolTipUjiKasus As System.Windows.Forms.Button
+    Friend WithEvents cbbCase As System.Windows.Forms.ComboBox
+    Friend WithEvents cbbHasilTampilan As System.Windows.Forms.ComboBox
+    Friend WithEvents btToolTip1 As System.Windows.Forms.Button
+    Friend WithEvents cbbMazhab As System.Windows.Forms.ComboBox
+    Friend WithEvents btToolTip2 As System.Windows.Forms.Button
+    Friend WithEvents cpnMiddleRightTop As LibCustomControl.UICustomPanel.CustomPanel
+    Friend WithEvents gbWasiatWaris As System.Windows.Forms.GroupBox
+    Friend WithEvents nudJumlahWasiatWaris As System.Windows.Forms.NumericUpDown
+    Friend WithEvents rbWasiatWaris2 As System.Windows.Forms.RadioButton
+    Friend WithEvents btToolTip5 As System.Windows.Forms.Button
+    Friend WithEvents rbWasiatWaris1 As System.Windows.Forms.RadioButton
+    Friend WithEvents nudWasiatWaris1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents nudWasiatWaris2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents gbArRad As System.Windows.Forms.GroupBox
+    Friend WithEvents btToolTip4 As System.Windows.Forms.Button
+    Friend WithEvents btToolTip3 As System.Windows.Forms.Button
+    Friend WithEvents cbRudd As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRuddToSpouse As System.Windows.Forms.CheckBox
+    Friend WithEvents gbJumlahHartaWaris As System.Windows.Forms.GroupBox
+End Class

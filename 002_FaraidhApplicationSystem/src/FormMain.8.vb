@@ -649,7 +649,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UjiKasusToolStripMenuItem.Click
-        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub2))
+        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub1))
         objFormMasterUjiKasus.Show()
         Me._currentChildForm = objFormMasterUjiKasus
     End Sub
@@ -674,7 +674,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub3))
+        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub1))
         objFormMasterUjiKasus.Show()
 
         Me._currentChildForm = objFormMasterUjiKasus

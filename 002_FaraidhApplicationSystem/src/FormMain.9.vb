@@ -603,7 +603,7 @@ Partial Public Class FormMain
         tspHelp.ShowDropDown()
     End Sub
 
-    Private Sub llbZALRENEX_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbZALRENEX.LinkClicked
+    Private Sub llbZALRENEX_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbDEFA.LinkClicked
         Dim child As New FormAboutMe(Me)
 
         child.Show()

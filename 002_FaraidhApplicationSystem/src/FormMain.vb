@@ -130,38 +130,18 @@ Partial Public Class FormMain
     Friend WithEvents llbDEFA As System.Windows.Forms.LinkLabel
     Friend WithEvents pnLogo As System.Windows.Forms.Panel
 
-    Private _none As CGeneral.Rational
-    Private _half As CGeneral.Rational
-    Private _third As CGeneral.Rational
-    Private _quarter As CGeneral.Rational
-    Private _sixth As CGeneral.Rational
-    Private _eighth As CGeneral.Rational
-    Private _twothirds As CGeneral.Rational
-    Private _toShare As CGeneral.Rational
 
 
     Private _UCInputJumlahAhliWaris As UCInputJumlahAhliWaris
     Private _currentChildForm As Form
 
 
-    Private _htDalilTitle As Hashtable
-    Private _htDalilMapNumber As Hashtable
-    Private _arrayShares() As CGeneral.Rational
-    Private _htHeirsName As Hashtable
     Private _strMazhab As String
     Private _firstHeirsIndex As Integer
     Private _lastHeirsIndex As Integer
-    Private _flagFemaleDescendant As Boolean
-    Private _flagFemaleAgnates As Boolean
-    Private _flagGFatherBrother As Boolean
-
-    Private _isAllowRuddToSpouses As Boolean
-    Private _isMushtarika As Boolean
-    Private _isExistsBequest As Boolean
 
 
-    Private _runningSum As CGeneral.Rational
-    Private _remain As CGeneral.Rational
+
     ''' <summary>
     ''' Decimal keeps money amounts free of binary rounding, but division still rounds. For example,
     ''' 100 / 3 gives 33.333333333333333333333333333, and three such shares add up to
@@ -169,13 +149,7 @@ Partial Public Class FormMain
     ''' </summary>
     Private _bequestShareAmount As Decimal
     Private _shareAmountNetto As Decimal
-    Private _isShowPercent As Boolean
 
-    ''' <summary>
-    ''' Both fields are String and start as Nothing. Concatenating with &amp; treats Nothing as an
-    ''' empty string.
-    ''' </summary>
-    Private _strMarkedDalil As String
     ''' <summary>
     ''' "As Integer" at the end of each list applies to every name in that list, so all of these are
     ''' Integer and start at 0 until assigned.

@@ -306,7 +306,6 @@ Public Class UCBaganKeturunan
         DrawHierarchyLine(g, Me.lbIbu, Me.gbPewaris)
 
 
-        g.Dispose()
     End Sub
 
     ''' <summary>

@@ -1173,6 +1173,7 @@ Partial Public Class FormMain
                 If _strMazhab = "Maliki" OrElse _strMazhab = "Syafii" Then
 
                     Deprive(_relativeM, "saudara laki/perempuan seibu tidak mendapat bagian waris (Menurut Mazhab Maliki/Syafi'i)")
+                    share = _none
 
                 Else
 

@@ -23,6 +23,7 @@ Partial Public Class FormMain
         'Load current OtherSetting
 
         Dim mazhabID As Integer = CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase WHERE SubCaseID=" & SubCaseID, "")
+        cbbMazhab.SelectedValue = mazhabID
 
         Dim rbMazhab As RadioButton = Nothing
         ' Only the first radio button whose Tag equals mazhabID is checked. If no Tag matches, the

@@ -41,6 +41,7 @@ Partial Class FormMasterUjiKasus
         Me.Panel9 = New System.Windows.Forms.Panel
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.btDeleteSubCase = New System.Windows.Forms.Button
+        Me.btSave = New System.Windows.Forms.Button
         Me.cbAllowRuddToSpouses = New System.Windows.Forms.CheckBox
         Me.btEditSubCase = New System.Windows.Forms.Button
         Me.cbbSubCase = New System.Windows.Forms.ComboBox
@@ -240,6 +241,7 @@ Partial Class FormMasterUjiKasus
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.btDeleteSubCase)
+        Me.GroupBox1.Controls.Add(Me.btSave)
         Me.GroupBox1.Controls.Add(Me.cbAllowRuddToSpouses)
         Me.GroupBox1.Controls.Add(Me.btEditSubCase)
         Me.GroupBox1.Controls.Add(Me.cbbSubCase)
@@ -264,6 +266,16 @@ Partial Class FormMasterUjiKasus
         Me.btDeleteSubCase.TabIndex = 84
         Me.btDeleteSubCase.Text = "Hapus Su&b Kasus"
         Me.btDeleteSubCase.UseVisualStyleBackColor = False
+        '
+        'btSave
+        '
+        Me.btSave.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.btSave.Location = New System.Drawing.Point(677, 16)
+        Me.btSave.Name = "btSave"
+        Me.btSave.Size = New System.Drawing.Size(102, 26)
+        Me.btSave.TabIndex = 85
+        Me.btSave.Text = "&Simpan"
+        Me.btSave.UseVisualStyleBackColor = False
         '
         'cbAllowRuddToSpouses
         '
@@ -438,6 +450,7 @@ Partial Class FormMasterUjiKasus
     Friend WithEvents btDeleteCase As System.Windows.Forms.Button
     Friend WithEvents btEditCase As System.Windows.Forms.Button
     Friend WithEvents btDeleteSubCase As System.Windows.Forms.Button
+    Friend WithEvents btSave As System.Windows.Forms.Button
     Friend WithEvents btEditSubCase As System.Windows.Forms.Button
     Friend WithEvents cbAllowRuddToSpouses As System.Windows.Forms.CheckBox
     Friend WithEvents cbAllowRudd As System.Windows.Forms.CheckBox

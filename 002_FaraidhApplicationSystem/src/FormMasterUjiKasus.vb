@@ -85,7 +85,7 @@ Public Class FormMasterUjiKasus
         isFormAlreadyLoad = True
 
     End Sub
-    Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
         Dim sMessage As MsgBoxResult = MsgBox("Anda yakin akan menyimpannya?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
         If sMessage = MsgBoxResult.Yes Then
@@ -159,14 +159,14 @@ Public Class FormMasterUjiKasus
     Private Sub Load_OtherSetting(ByVal SubCaseID As Integer)
         'Mazhab
         cbbMazhab.SelectedValue = CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase WHERE SubCaseID=" & SubCaseID, "")
-        Dim bAllow As Boolean = CCommand.ExecScalar(0, "SELECT IsAllowRudd FROM SubCase WHERE SubCaseID=" & SubCaseID, "")
+        Dim bAllow As Boolean = CCommand.ExecScalar(0, "SELECT IsAllowRudd FROM SubCase WHERE SubCaseID=" & SubCaseID, "False")
         If bAllow = True Then
             cbAllowRudd.Checked = True
         Else
             cbAllowRudd.Checked = False
         End If
 
-        Dim bAllowRuddToSpouses As Boolean = CCommand.ExecScalar(0, "SELECT IsAllowRuddToSpouse FROM SubCase WHERE SubCaseID=" & SubCaseID, "")
+        Dim bAllowRuddToSpouses As Boolean = CCommand.ExecScalar(0, "SELECT IsAllowRuddToSpouse FROM SubCase WHERE SubCaseID=" & SubCaseID, "False")
         If bAllowRuddToSpouses = True Then 'Pengembalian Ke Suami isteri
             cbAllowRuddToSpouses.Checked = True
         Else
@@ -338,7 +338,7 @@ Public Class FormMasterUjiKasus
 
         ' On failure the method returns before any SubCaseDetail row is written and before
         ' Acceptor is called.
-        If CCommand.ExecInsertOrUpdate(0, "SubCase", Arr, CCommand.InsertOrUpdate.Insert, "") = False Then
+        If CCommand.ExecInsertOrUpdate(0, "SubCase", Arr, CCommand.InsertOrUpdate.Update, " WHERE SubCaseID=" & SubCaseID) = False Then
             Exit Sub
         End If
         For Each Co In UC.Controls

@@ -1,0 +1,63 @@
+Imports Faraidh_Application_System
+
+''' <summary>
+''' Drives 002's FormMain as a user would: counts go into the family tree, the calculation runs from
+''' btProcess, and the results are read from the controls that show them.
+''' </summary>
+Public Module FasHelper
+    ''' <summary>
+    ''' Starts FormMain on a database made afresh from its script.
+    ''' </summary>
+    Public Function OpenFas() As FormMain
+        IO.File.Delete("Sistem Waris.mdb")
+        Dim form As New FormMain()
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Public Function Tree(ByVal form As FormMain) As UCBaganKeturunan
+        Return form.SCInputJumlahAhliWaris.Panel2.Controls.OfType(Of UCBaganKeturunan)().First()
+    End Function
+
+    ''' <summary>
+    ''' Sets the counts by Tag (6 the husband, 7 the wife) in the tree and runs the calculation.
+    ''' </summary>
+    Public Sub Calculate(ByVal form As FormMain, ByVal ParamArray counts() As Integer)
+        For i As Integer = 0 To counts.Length - 1 Step 2
+            If counts(i) = 6 Then Tree(form).rbSuami.Checked = True
+            If counts(i) = 7 Then Tree(form).rbIstri.Checked = True
+            Tree(form).SetValueForNud(counts(i), counts(i + 1))
+        Next
+        form.TabControl1.SelectedIndex = 0
+        form.btProcess.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Public Function ResultText(ByVal form As FormMain) As String
+        Return form.pnResultText.Controls.OfType(Of UCResultText)().First().txtResult.Text
+    End Function
+
+    ''' <summary>
+    ''' The share of each group of heirs in the result table, by the heir's name.
+    ''' </summary>
+    Public Function Shares(ByVal form As FormMain) As Dictionary(Of String, String)
+        Dim grid = form.pnResultTable.Controls.OfType(Of DataGridView)().First()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Convert.ToString(r.Cells(2).Value) <> "") _
+            .ToDictionary(Function(r) Convert.ToString(r.Cells(0).Value), Function(r) Convert.ToString(r.Cells(2).Value))
+    End Function
+
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Public Sub ClickLink(ByVal link As LinkLabel)
+        Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        onLinkClicked.Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    Public Sub Click(ByVal control As Control)
+        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        onClick.Invoke(control, {EventArgs.Empty})
+    End Sub
+End Module

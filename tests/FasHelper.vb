@@ -8,8 +8,8 @@ Public Module FasHelper
     ''' <summary>
     ''' Starts FormMain on a database made afresh from its script.
     ''' </summary>
-    Public Function OpenFas() As FormMain
-        IO.File.Delete("Sistem Waris.mdb")
+    Public Function OpenFas(Optional ByVal fresh As Boolean = True) As FormMain
+        If fresh Then IO.File.Delete("Sistem Waris.mdb")
         Dim form As New FormMain()
         form.Show()
         Application.DoEvents()
@@ -49,6 +49,10 @@ Public Module FasHelper
 
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Public Function Find(Of T As Control)(ByVal parent As Control) As T
+        Return parent.Controls.Cast(Of Control)().Select(Function(c) If(TypeOf c Is T, DirectCast(c, T), Find(Of T)(c))).FirstOrDefault(Function(c) c IsNot Nothing)
     End Function
 
     Public Sub ClickLink(ByVal link As LinkLabel)

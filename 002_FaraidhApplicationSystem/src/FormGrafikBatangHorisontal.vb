@@ -14,7 +14,7 @@ Public Class FormGrafikBatangHorisontal
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        CallerForm = callerform
+        Me.CallerForm = callerform
         ' The caller stays disabled until this form's FormClosing enables it again.
         CallerForm.Enabled = False
     End Sub

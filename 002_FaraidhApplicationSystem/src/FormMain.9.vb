@@ -478,6 +478,7 @@ Partial Public Class FormMain
 
     Private Sub TentangPembuatToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TentangPembuatToolStripMenuItem.Click
         Dim child As New FormAboutMe(Me)
+        child.Show()
 
         child.Show()
         _currentChildForm = child

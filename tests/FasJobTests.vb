@@ -1,0 +1,101 @@
+Imports Faraidh_Application_System
+
+''' <summary>
+''' 002's jobs, used through FormMain and the forms it opens, as a user would.
+''' </summary>
+Public Class FasJobTests
+    Private Shared Function GridCount(ByVal heir As String) As String
+        Return UCInputJumlahAhliWaris.dtData.Rows.Cast(Of DataRow)().First(Function(r) CStr(r(0)) = heir)(1).ToString()
+    End Function
+
+    <Fact>
+    Public Sub TheTreeAndTheGridStayInStep()
+        Dim form = OpenFas()
+        Dim tree = FasHelper.Tree(form)
+        tree.nudAnakLakiLaki.Value = 3
+        Assert.Equal("3", GridCount("Anak laki - laki"))
+        UCInputJumlahAhliWaris.DGV1.Rows(1).Cells(1).Value = 2
+        Assert.Equal(2D, tree.nudAnakPerempuan.Value)
+        tree.btAllToOne.PerformClick()
+        Assert.Equal("1", GridCount("Ibu"))
+        tree.btAllToZero.PerformClick()
+        Assert.Equal("0", GridCount("Anak laki - laki"))
+        tree.btRandom.PerformClick()
+        Assert.True(tree.nudAyah.Value <= 1)
+        tree.rbIstri.Checked = True
+        Assert.Equal(4D, tree.nudSuamiAtauIstri.Maximum)
+        tree.rbSuami.Checked = True
+        Assert.Equal(1D, tree.nudSuamiAtauIstri.Maximum)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheCalculationShowsTextTableAndChartChoice()
+        Dim form = OpenFas()
+        form.nudJumlahHartaWaris.Value = 1200
+        form.nudJumlahHutangPewaris.Value = 200
+        Assert.Equal("1000", CGeneral.RemoveFormatNoprefix(form.lbJumlahHartaWarisBersih.Text).ToString())
+        form.cbbMazhab.Text = "Hanafi"
+        Calculate(form, 1, 1, 9, 1)
+        Assert.Contains("> Anak laki - laki (1 orang), bagian warisnya adalah : 5/6 (83.33%). Dengan jumlah = ", ResultText(form))
+        Assert.Contains("> Mazhab yang dipakai : Hanafi", ResultText(form))
+        Assert.Equal(8, form.pnResultTable.Controls.OfType(Of DataGridView)().First().ColumnCount)
+        Assert.Single(form.pnResultGrafik.Controls.OfType(Of UC_PilihanGrafik)())
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ADalilLinkOpensItsText()
+        Dim form = OpenFas()
+        Calculate(form, 1, 1)
+        Dim link = form.pnResultText.Controls.OfType(Of UCResultText)().First().txtResult.Controls.OfType(Of LinkLabel)().First()
+        Assert.Contains("QS An-Nisa (4) ayat 11: bagian anak", link.Text)
+        Click(link)
+        Assert.Contains("bagian anak laki-laki sama dengan bagian dua anak perempuan", OpenForm(Of FormToolTip)().txtText.Text)
+        OpenForm(Of FormToolTip)().Close()
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EachChartOpensWithTheResultAndItsButtonsWork()
+        Dim form = OpenFas()
+        Calculate(form, 1, 1, 2, 2)
+        form.TabControl1.SelectedIndex = 3
+        Dim choice = form.pnResultGrafik.Controls.OfType(Of UC_PilihanGrafik)().First()
+        Using d As New Dialogs()
+            choice.btGrafikPie.PerformClick()
+            Dim pie = OpenForm(Of FormGrafikPie)()
+            Assert.Equal("Bagian waris", pie.TxtJudul1.Text)
+            pie.btPrint.PerformClick()
+            pie.btRefresh.PerformClick()
+            ClickLink(pie.LLBGColor)
+            pie.Close()
+            choice.btGrafikBatangVertikal.PerformClick()
+            Dim bars = OpenForm(Of FormGrafikBatangVertikal)()
+            Assert.Equal("Bagian waris", bars.TxtJudul1.Text)
+            bars.btPrint.PerformClick()
+            bars.rbSemiTransparan.Checked = True
+            bars.btRefresh.PerformClick()
+            bars.Close()
+            choice.btGrafikGarisVertikal.PerformClick()
+            Dim lines = OpenForm(Of FormGrafikGarisVertikal)()
+            Assert.Equal("Bagian waris", lines.TxtJudul1.Text)
+            lines.btPrint.PerformClick()
+            ClickLink(lines.LLBGColor)
+            lines.btRefresh.PerformClick()
+            lines.Close()
+            ' Three print previews and two colour dialogs; Mono adds its own note that no printer is
+            ' installed here.
+            Assert.True(d.Texts.Where(Function(t) t.StartsWith(vbLf & "Page")).Count() >= 3)
+            Assert.Equal(2, d.Texts.Where(Function(t) t.StartsWith("Color")).Count())
+        End Using
+        choice.btGrafikBatangHorisontal.PerformClick()
+        Dim flash = OpenForm(Of FormGrafikBatangHorisontal)()
+        Assert.Contains("Anak perempuan (2 orang)", IO.File.ReadAllText("tempDataChart.xml"))
+        Assert.Equal("Bagian waris", Find(Of AxShockwaveFlashObjects.AxShockwaveFlash)(flash).Variables("TeksJudul3"))
+        flash.Close()
+        Console.WriteLine("EN " & form.Enabled & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & f.Visible)))
+        Assert.True(form.Enabled)
+        form.Close()
+    End Sub
+End Class

@@ -27,7 +27,7 @@ Public Class Dialogs
             Texts.Add(dialog.Text & vbLf & String.Join(vbLf, controls.OfType(Of Label)().Select(Function(l) l.Text)) & If(message Is Nothing, "", message.GetValue(dialog)))
             Dim box = controls.OfType(Of TextBox)().FirstOrDefault()
             If box IsNot Nothing AndAlso _answers.Count > 0 Then box.Text = _answers.Dequeue()
-            Dim ok = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK OrElse b.DialogResult = DialogResult.Yes)
+            Dim ok = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK OrElse b.DialogResult = DialogResult.Yes OrElse {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
             If ok IsNot Nothing Then ok.PerformClick() Else dialog.Close()
         Next
     End Sub

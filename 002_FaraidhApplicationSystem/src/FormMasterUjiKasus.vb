@@ -360,13 +360,15 @@ Public Class FormMasterUjiKasus
                 End If
 
 
+                ' A GroupBox that holds no NumericUpDown, such as the one around Pewaris, saves nothing.
+                If Not TypeOf Co Is NumericUpDown Then Continue For
                 nud = DirectCast(Co, NumericUpDown)
 
                 col.Clear()
                 col.Add("SubCaseID", SubCaseID)
                 ' The Tag-6 control stands for either spouse: UC.rbSuami picks HeirsID 6 or 7 for
-                ' the stored row, while the existing-amount lookup and the WHERE clause below
-                ' still use the Tag.
+                ' the stored row, and the existing-amount lookup and the WHERE clause below use
+                ' that HeirsID too.
                 If nud.Tag = 6 Then 'if is 'pengganti' = Suami/isteri
                     If UC.rbSuami.Checked = True Then
                         col.Add("HeirsID", 6)
@@ -381,12 +383,12 @@ Public Class FormMasterUjiKasus
                 col.Add("Amount", nud.Value)
 
 
-                SQL = " WHERE SubCaseID = " & SubCaseID & " AND HeirsID = " & nud.Tag
+                SQL = " WHERE SubCaseID = " & SubCaseID & " AND HeirsID = " & col.Item2(1)
 
                 ' Amounts are stored sparsely. With no existing row, only a nonzero amount is
                 ' inserted. With a row, a nonzero amount updates it only when it differs (3 to 5
                 ' updates, 5 to 5 writes nothing), and zero deletes the row.
-                If ht(nud.Tag) Is Nothing Then
+                If ht(CInt(col.Item2(1))) Is Nothing Then
                     If nud.Value <> 0 Then
                         If CCommand.ExecInsertOrUpdate(0, "SubCaseDetail", col, CCommand.InsertOrUpdate.Insert, "") = False Then
                             Exit Sub
@@ -395,7 +397,7 @@ Public Class FormMasterUjiKasus
                 Else
 
                     If nud.Value <> 0 Then 'if not 0 edit the numerick up down value, else delete
-                        If ht(nud.Tag) <> nud.Value Then 'update if is different
+                        If ht(CInt(col.Item2(1))) <> nud.Value Then 'update if is different
                             If CCommand.ExecInsertOrUpdate(0, "SubCaseDetail", col, CCommand.InsertOrUpdate.Update, SQL) = False Then
                                 Exit Sub
                             End If

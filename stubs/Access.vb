@@ -11,7 +11,7 @@ Namespace Microsoft.Office.Interop.Access
 
     Public Class DBEngine
         Public Sub CompactDatabase(ByVal SrcName As String, ByVal DstName As String)
-            File.Copy(SrcName, DstName)
+            File.WriteAllBytes(DstName, File.ReadAllBytes(SrcName))
         End Sub
     End Class
 

@@ -99,3 +99,49 @@ Public Class FasJobTests
         form.Close()
     End Sub
 End Class
+
+Public Class FasExportHelpTests
+    <Fact>
+    Public Sub TheTextAndTableResultsGoToExcel()
+        Dim form = OpenFas()
+        Calculate(form, 1, 1)
+        form.btExcelText.PerformClick()
+        Assert.Contains("> Anak laki - laki (1 orang), bagian warisnya adalah : SEMUANYA", IO.File.ReadAllText("$Sheet1.txt"))
+        form.TabControl1.SelectedIndex = 2
+        form.btExcelTable.PerformClick()
+        Assert.Contains("Anak laki - laki" & vbTab & "1" & vbTab & "Semuanya", IO.File.ReadAllText("$Sheet1.txt"))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HelpTipsAndAboutWindowsOpen()
+        Dim form = OpenFas()
+        form.btToolTip1.PerformClick()
+        Assert.Equal("Pilih hasil tampilan sesuai dengan yang diinginkan", OpenForm(Of FormToolTip)().txtText.Text)
+        OpenForm(Of FormToolTip)().btClose.PerformClick()
+        GetType(Control).GetMethod("OnMouseHover", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.btToolTip2, {EventArgs.Empty})
+        Assert.StartsWith("Klik tombol ini", form.ToolTip1.GetToolTip(form.btToolTip2))
+        form.UcapanTerimaKasihToolStripMenuItem.PerformClick()
+        OpenForm(Of FormAboutThanks)().Close()
+        form.TentangPembuatToolStripMenuItem.PerformClick()
+        Assert.True(OpenForm(Of FormAboutMe)().Visible)
+        OpenForm(Of FormAboutMe)().Close()
+        ClickLink(form.llbDEFA)
+        OpenForm(Of FormAboutMe)().Close()
+        Assert.True(form.Enabled)
+        Using d As New Dialogs()
+            form.TentangFaraidhToolStripMenuItem.PerformClick()
+            Assert.Contains("File rusak atau hilang!. Install kembali aplikasi ini", d.Texts.Single())
+        End Using
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingCompactsTheDatabase()
+        Dim form = OpenFas()
+        IO.File.SetLastWriteTime("Sistem Waris.mdb", New Date(2000, 1, 1))
+        form.Close()
+        Assert.True(IO.File.GetLastWriteTime("Sistem Waris.mdb").Year > 2000)
+        Assert.Empty(IO.Directory.GetFiles(".", "temp*.ldb"))
+    End Sub
+End Class

@@ -4,7 +4,7 @@ Imports System.Net
 Imports System.Security
 Public Class CInputOutput
 
-    Public Shared TempPath As String = "C:\Temp\"
+    Public Shared TempPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "WINWARIS") & "\"
     ''' <summary>
     ''' A failed request, including an error status that makes GetResponse throw, returns False
     ''' instead of raising.
@@ -47,7 +47,7 @@ Public Class CInputOutput
         Return strFinal
     End Function
     Public Shared Function GetDirectoryPath(ByVal Path As String) As String
-        While (Path.EndsWith("\") = False)
+        While (Path.EndsWith("\") = False AndAlso Path.EndsWith(IO.Path.DirectorySeparatorChar) = False)
             Path = Path.Remove(Path.Length - 1, 1)
         End While
         Return Path

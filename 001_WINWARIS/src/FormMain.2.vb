@@ -18,7 +18,7 @@ Partial Public Class FormMain
         ' The database is opened before any of the Fill_ and Load_ calls below, because each of
         ' them queries it. The path is built from the process working directory, not the folder of
         ' the executable.
-        Call CConnection.MakeConnection(CConnection.ServerType.MsAccess2000, _
+        Call Faraidh_Application_System.CConnection.MakeConnection(Faraidh_Application_System.CConnection.ServerType.MsAccess2000, _
                                         Directory.GetCurrentDirectory() & "/" & _
                                         "Sistem Waris.mdb", "", "", "")
         FormatColumn_dtResultText()

@@ -318,7 +318,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UjiKasusToolStripMenuItem.Click
-        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub)
+        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub1)
         frmM.Show()
 
         _currentChildForm = frmM
@@ -341,7 +341,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub)
+        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub1)
         frmM.Show()
 
         _currentChildForm = frmM

@@ -67,7 +67,7 @@ Partial Class FormMain
         Me.CustomPanel1 = New LibCustomControl.UICustomPanel.CustomPanel()
         Me.cpnBottom = New LibCustomControl.UICustomPanel.CustomPanel()
         Me.pnLogo = New System.Windows.Forms.Panel()
-        Me.llbZALRENEX = New System.Windows.Forms.LinkLabel()
+        Me.llbDEFA = New System.Windows.Forms.LinkLabel()
         Me.CustomPanel3 = New LibCustomControl.UICustomPanel.CustomPanel()
         Me.CustomPanel4 = New LibCustomControl.UICustomPanel.CustomPanel()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -746,7 +746,7 @@ Partial Class FormMain
         Me.cpnBottom.BackgroundColor1 = System.Drawing.Color.SteelBlue
         Me.cpnBottom.BackgroundColor2 = System.Drawing.Color.CornflowerBlue
         Me.cpnBottom.Controls.Add(Me.pnLogo)
-        Me.cpnBottom.Controls.Add(Me.llbZALRENEX)
+        Me.cpnBottom.Controls.Add(Me.llbDEFA)
         Me.cpnBottom.Controls.Add(Me.LLProcess1)
         Me.cpnBottom.Controls.Add(Me.LLProcess3)
         Me.cpnBottom.Controls.Add(Me.LLProcess2)
@@ -771,19 +771,19 @@ Partial Class FormMain
         '
         'llbZALRENEX
         '
-        Me.llbZALRENEX.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.llbZALRENEX.AutoSize = True
-        Me.llbZALRENEX.BackColor = System.Drawing.Color.Transparent
-        Me.llbZALRENEX.Font = New System.Drawing.Font("Verdana", 8.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.llbZALRENEX.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.llbZALRENEX.LinkColor = System.Drawing.Color.Black
-        Me.llbZALRENEX.Location = New System.Drawing.Point(886, 19)
-        Me.llbZALRENEX.Name = "llbZALRENEX"
-        Me.llbZALRENEX.Size = New System.Drawing.Size(135, 13)
-        Me.llbZALRENEX.TabIndex = 4
-        Me.llbZALRENEX.TabStop = True
-        Me.llbZALRENEX.Text = "ZALRENEX TECHNOLOGIES"
-        Me.llbZALRENEX.Visible = False
+        Me.llbDEFA.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.llbDEFA.AutoSize = True
+        Me.llbDEFA.BackColor = System.Drawing.Color.Transparent
+        Me.llbDEFA.Font = New System.Drawing.Font("Verdana", 8.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.llbDEFA.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.llbDEFA.LinkColor = System.Drawing.Color.Black
+        Me.llbDEFA.Location = New System.Drawing.Point(886, 19)
+        Me.llbDEFA.Name = "llbZALRENEX"
+        Me.llbDEFA.Size = New System.Drawing.Size(135, 13)
+        Me.llbDEFA.TabIndex = 4
+        Me.llbDEFA.TabStop = True
+        Me.llbDEFA.Text = "ZALRENEX TECHNOLOGIES"
+        Me.llbDEFA.Visible = False
         '
         'CustomPanel3
         '

@@ -647,6 +647,7 @@ Partial Public Class FormMain
                 If _strMazhab = "Maliki" OrElse _strMazhab = "Syafii" Then
                     ' 1. Jika menganut Mazhab Maliki/Syafii-i, saudara laki/perempuan seibu tidak berhak mendapatkan bagian
                     Deprive(_relativeM, "saudara laki/perempuan seibu tidak mendapat bagian waris (Menurut Mazhab Maliki/Syafi'i)")
+                    shares = _none
                 Else
                     ' 2. Jika dengan Mazhab Hanafi..., saudara laki/perempuan seibu mendapatkan bagian melalui jalan Ashobah
                     shares = _toShare

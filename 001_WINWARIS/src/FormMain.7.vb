@@ -186,7 +186,29 @@ Partial Public Class FormMain
         ShowResultTable()
         ShowResultHTML()
         ShowResultHTMLTable()
+        ShowResultGraphic()
         FormResult.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the pie chart of the shares on FormResult: each heir who takes a share, with the
+    ''' count, and the percent of the estate.
+    ''' </summary>
+    Private Sub ShowResultGraphic()
+        _dtResultGraphic = New DataTable
+        _dtResultGraphic.Columns.Add("Ahli Waris")
+        _dtResultGraphic.Columns.Add("Percent Bagian Waris")
+        For idx As Integer = 0 To _arrayShares.Length - 1
+            If Not IsVoid(idx) Then
+                _dtResultGraphic.Rows.Add(_htHeirsName(idx) & " (" & _arrayHeirs(idx) & " orang)", _
+                    Decimal.Round(CDec((_arrayShares(idx).Numerator * 100) / _arrayShares(idx).Denominator), 2))
+            End If
+        Next
+
+        Dim ucGraphic As New UCGraphicPie(FormResult)
+        ucGraphic.DATAKIRIMAN(_dtResultGraphic, "Bagian waris", "Ahli waris", "Percent bagian")
+        ucGraphic.Parent = FormResult.pnResultGrafik
+        ucGraphic.Dock = DockStyle.Fill
     End Sub
 
     Private Sub SetCurrentChildForm(ByVal ReceivedForm As Form)
@@ -223,8 +245,9 @@ Partial Public Class FormMain
                     End If
 
                     Dim strDalilParse() As String = Split(str, _strMarkedDalil)
-                    ' Keys are stored comma-terminated, for example "3,7," for two sources.
-                    strKey &= strDalilParse(1) & ","
+                    ' Keys are joined with ";", as UCResultText splits them, for example "3;7" for
+                    ' two sources.
+                    strKey &= If(strKey = "", "", ";") & strDalilParse(1)
                 Next
 
                 ' The line is cut from the first marker onward, so only the text before it

@@ -49,6 +49,8 @@ Partial Class FormResult
         Me.btExcelTable = New System.Windows.Forms.Button()
         Me.Panel18 = New System.Windows.Forms.Panel()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPageGrafik = New System.Windows.Forms.TabPage()
+        Me.pnResultGrafik = New System.Windows.Forms.Panel()
         Me.pnResultHTMLTable = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -78,6 +80,7 @@ Partial Class FormResult
         Me.TabControl1.Controls.Add(Me.TabPage5)
         Me.TabControl1.Controls.Add(Me.TabPage3)
         Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPageGrafik)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.Font = New System.Drawing.Font("Verdana", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TabControl1.Location = New System.Drawing.Point(0, 0)
@@ -370,6 +373,20 @@ Partial Class FormResult
         Me.TabPage1.Text = "Summary"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
+        'TabPageGrafik
+        '
+        Me.TabPageGrafik.Controls.Add(Me.pnResultGrafik)
+        Me.TabPageGrafik.Name = "TabPageGrafik"
+        Me.TabPageGrafik.Size = New System.Drawing.Size(800, 384)
+        Me.TabPageGrafik.TabIndex = 6
+        Me.TabPageGrafik.Text = "Hasil (Grafik)"
+        Me.TabPageGrafik.UseVisualStyleBackColor = True
+        '
+        'pnResultGrafik
+        '
+        Me.pnResultGrafik.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnResultGrafik.Name = "pnResultGrafik"
+        '
         'pnResultHTMLTable
         '
         Me.pnResultHTMLTable.BackColor = System.Drawing.SystemColors.ControlDarkDark
@@ -510,6 +527,8 @@ Partial Class FormResult
     Friend WithEvents Panel18 As System.Windows.Forms.Panel
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageGrafik As System.Windows.Forms.TabPage
+    Friend WithEvents pnResultGrafik As System.Windows.Forms.Panel
     Friend WithEvents pnResultHTMLTable As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -64,6 +64,16 @@ Public Class FormResult
         CExcel.OpenExcel(HTMLTableFileName)
     End Sub
 
+    ''' <summary>
+    ''' The pie chart is drawn on its panel without being kept, so it is drawn again once its tab
+    ''' has been shown.
+    ''' </summary>
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        For Each pie As UCGraphicPie In pnResultGrafik.Controls.OfType(Of UCGraphicPie)()
+            If TabControl1.SelectedTab Is TabPageGrafik Then BeginInvoke(New MethodInvoker(AddressOf pie.EXEC_GRAFIK))
+        Next
+    End Sub
+
     Private Sub btWordSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btWordSummary.Click
         CWord.OpenWord(HTMLTableFileName)
     End Sub

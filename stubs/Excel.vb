@@ -73,7 +73,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Function Open(ByVal fileName As String) As Workbook
             Dim book As Workbook = Add()
             Dim sheet As Worksheet = book.Worksheets.Add()
-            sheet.Name = Path.GetFileNameWithoutExtension(fileName)
+            sheet.Name = Path.GetFileNameWithoutExtension(fileName.Replace("\", "/"))
             Dim row As Integer = 1
             For Each line As String In File.ReadAllLines(fileName)
                 sheet.Cells(row, 1) = line

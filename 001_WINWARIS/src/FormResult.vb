@@ -64,14 +64,21 @@ Public Class FormResult
         CExcel.OpenExcel(HTMLTableFileName)
     End Sub
 
+    Private isDrawingGrafik As Boolean = False
+
     ''' <summary>
-    ''' The pie chart is drawn on its panel without being kept, so it is drawn again once its tab
-    ''' has been shown.
+    ''' The pie chart is drawn on its panel without being kept, so it is drawn again each time the
+    ''' panel is painted; drawing refreshes the panel itself, which must not start another drawing.
     ''' </summary>
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
-        For Each pie As UCGraphicPie In pnResultGrafik.Controls.OfType(Of UCGraphicPie)()
-            If TabControl1.SelectedTab Is TabPageGrafik Then BeginInvoke(New MethodInvoker(AddressOf pie.EXEC_GRAFIK))
-        Next
+    Private Sub pnResultGrafik_ControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles pnResultGrafik.ControlAdded
+        Dim pie As UCGraphicPie = TryCast(e.Control, UCGraphicPie)
+        If pie Is Nothing Then Return
+        AddHandler pie.pnTengah.Paint, Sub()
+                                           If isDrawingGrafik Then Return
+                                           isDrawingGrafik = True
+                                           pie.EXEC_GRAFIK()
+                                           isDrawingGrafik = False
+                                       End Sub
     End Sub
 
     Private Sub btWordSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btWordSummary.Click

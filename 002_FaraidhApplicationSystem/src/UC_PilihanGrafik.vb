@@ -35,34 +35,30 @@ Public Class UC_PilihanGrafik
         JudulSbY = judulsumbuy
     End Sub
 
-    Private Sub btGrafikPie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btGrafikPie.Click
-        Dim child As New FormGrafikPie(CallerForm)
+    ''' <summary>
+    ''' Gives the chart form the data and titles, shows it, draws it (the Flash chart draws
+    ''' itself) and hands it to the caller.
+    ''' </summary>
+    Private Sub OpenChart(ByVal child As Object, ByVal draw As Boolean)
         child.DATAKIRIMAN(dtGrafik, Judul, JudulSbX, JudulSbY)
         child.Show()
-        child.EXEC_GRAFIK()
+        If draw Then child.EXEC_GRAFIK()
         Acceptor(child)
+    End Sub
+
+    Private Sub btGrafikPie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btGrafikPie.Click
+        OpenChart(New FormGrafikPie(CallerForm), True)
     End Sub
 
     Private Sub btGrafikBatangVertikal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btGrafikBatangVertikal.Click
-        Dim child As New FormGrafikBatangVertikal(CallerForm)
-        child.DATAKIRIMAN(dtGrafik, Judul, JudulSbX, JudulSbY)
-        child.Show()
-        child.EXEC_GRAFIK()
-        Acceptor(child)
+        OpenChart(New FormGrafikBatangVertikal(CallerForm), True)
     End Sub
 
     Private Sub btGrafikGarisVertikal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btGrafikGarisVertikal.Click
-        Dim child As New FormGrafikGarisVertikal(CallerForm)
-        child.DATAKIRIMAN(dtGrafik, Judul, JudulSbX, JudulSbY)
-        child.Show()
-        child.EXEC_GRAFIK()
-        Acceptor(child)
+        OpenChart(New FormGrafikGarisVertikal(CallerForm), True)
     End Sub
 
     Private Sub btGrafikBatangHorisontal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btGrafikBatangHorisontal.Click
-        Dim child As New FormGrafikBatangHorisontal(CallerForm)
-        child.DATAKIRIMAN(dtGrafik, Judul, JudulSbX, JudulSbY)
-        child.Show()
-        Acceptor(child)
+        OpenChart(New FormGrafikBatangHorisontal(CallerForm), False)
     End Sub
 End Class

@@ -22,6 +22,15 @@ Public Class FasCaseTests
         master.cbAllowRuddToSpouses.Checked = True
         Assert.Equal("3", CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase"))
         Assert.Equal("True", CCommand.ExecScalar(0, "SELECT IsAllowRuddToSpouse FROM SubCase"))
+        ' The first case and sub-case get ID 1, since 0 is "Uji Kasus Sendiri".
+        Assert.Equal("1|1", CCommand.ExecScalar(0, "SELECT CaseID FROM [Case]") & "|" & CCommand.ExecScalar(0, "SELECT SubCaseID FROM SubCase"))
+        ' Renaming the case reloads its sub-case, which keeps its mazhab, with no error message.
+        Using d As New Dialogs("Kasus B")
+            master.btEditCase.PerformClick()
+            Assert.Single(d.Texts)
+        End Using
+        Assert.Equal("Maliki", master.cbbMazhab.Text)
+        Assert.Equal("3", CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase"))
         Dim tree = Find(Of UCBaganKeturunan)(master)
         tree.nudAnakLakiLaki.Value = 2
         tree.rbIstri.Checked = True
@@ -55,6 +64,8 @@ Public Class FasCaseTests
         CCommand.ExecInsertOrUpdate(0, "SubCase", row, CCommand.InsertOrUpdate.Insert)
         row.Clear() : row.Add("SubCaseID", 1) : row.Add("HeirsID", 1) : row.Add("Amount", 2)
         CCommand.ExecInsertOrUpdate(0, "SubCaseDetail", row, CCommand.InsertOrUpdate.Insert)
+        row.Clear() : row.Add("SubCaseID", 1) : row.Add("HeirsID", 7) : row.Add("Amount", 1)
+        CCommand.ExecInsertOrUpdate(0, "SubCaseDetail", row, CCommand.InsertOrUpdate.Insert)
         Dim form = OpenFas(fresh:=False)
         form.cbbCase.SelectedIndex = 1
         form.cbbSubCase.SelectedIndex = 0
@@ -62,6 +73,10 @@ Public Class FasCaseTests
         Assert.Equal("Maliki", form.cbbMazhab.Text)
         Assert.False(form.cbRudd.Checked)
         Assert.Equal(2D, Tree(form).nudAnakLakiLaki.Value)
+        Assert.Equal(1D, Tree(form).nudSuamiAtauIstri.Value)
+        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included.
+        form.cbbCase.SelectedIndex = 0
+        Assert.Equal("0|0", Tree(form).nudAnakLakiLaki.Value & "|" & Tree(form).nudSuamiAtauIstri.Value)
         form.Close()
     End Sub
 End Class

@@ -26,8 +26,42 @@ Public Class FasJobTests
         Assert.Equal(4D, tree.nudSuamiAtauIstri.Maximum)
         tree.rbSuami.Checked = True
         Assert.Equal(1D, tree.nudSuamiAtauIstri.Maximum)
+        ' A count typed into a spouse's row chooses that spouse; a 0 in the other spouse's row
+        ' changes nothing.
+        tree.rbIstri.Checked = True
+        UCInputJumlahAhliWaris.DGV1.Rows(5).Cells(1).Value = 1
+        Assert.True(tree.rbSuami.Checked)
+        Assert.Equal("1|0", GridCount("Suami") & "|" & GridCount("Istri"))
+        UCInputJumlahAhliWaris.DGV1.Rows(6).Cells(1).Value = 0
+        Assert.Equal(1D, tree.nudSuamiAtauIstri.Value)
+        UCInputJumlahAhliWaris.DGV1.Rows(6).Cells(1).Value = 3
+        Assert.True(tree.rbIstri.Checked)
+        Assert.Equal("0|3", GridCount("Suami") & "|" & GridCount("Istri"))
         form.Close()
     End Sub
+
+    ''' <summary>
+    ''' Whether the chart form's drawing area shows a drawing on the screen once the window has
+    ''' settled.
+    ''' </summary>
+    Private Shared Function ShowsADrawing(ByVal chart As Form) As Boolean
+        Dim panel = chart.Controls.Find("pnTengah", True)(0)
+        For i As Integer = 1 To 10
+            Threading.Thread.Sleep(50)
+            Application.DoEvents()
+        Next
+        Dim area = panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle)
+        Using shot As New Bitmap(area.Width, area.Height), g = Graphics.FromImage(shot)
+            g.CopyFromScreen(area.Location, Point.Empty, area.Size)
+            Dim drawn = 0
+            For x As Integer = 0 To area.Width - 1 Step 4
+                For y As Integer = 0 To area.Height - 1 Step 4
+                    If shot.GetPixel(x, y).ToArgb() <> panel.BackColor.ToArgb() Then drawn += 1
+                Next
+            Next
+            Return drawn > 500
+        End Using
+    End Function
 
     <Fact>
     Public Sub TheCalculationShowsTextTableAndChartChoice()
@@ -65,6 +99,7 @@ Public Class FasJobTests
         Using d As New Dialogs()
             choice.btGrafikPie.PerformClick()
             Dim pie = OpenForm(Of FormGrafikPie)()
+            Assert.True(ShowsADrawing(pie))
             Assert.Equal("Bagian waris", pie.TxtJudul1.Text)
             pie.btPrint.PerformClick()
             pie.btRefresh.PerformClick()
@@ -72,6 +107,7 @@ Public Class FasJobTests
             pie.Close()
             choice.btGrafikBatangVertikal.PerformClick()
             Dim bars = OpenForm(Of FormGrafikBatangVertikal)()
+            Assert.True(ShowsADrawing(bars))
             Assert.Equal("Bagian waris", bars.TxtJudul1.Text)
             bars.btPrint.PerformClick()
             bars.rbSemiTransparan.Checked = True
@@ -79,6 +115,7 @@ Public Class FasJobTests
             bars.Close()
             choice.btGrafikGarisVertikal.PerformClick()
             Dim lines = OpenForm(Of FormGrafikGarisVertikal)()
+            Assert.True(ShowsADrawing(lines))
             Assert.Equal("Bagian waris", lines.TxtJudul1.Text)
             lines.btPrint.PerformClick()
             ClickLink(lines.LLBGColor)

@@ -83,12 +83,31 @@ Public Class RuleTests
 
     <Fact>
     Public Sub TheBequestComesFirst()
-        Check("Tanpa Mazhab", Sub(f)
-                                  DirectCast(Setting(f, "rbWasiatWaris1"), RadioButton).Checked = True
-                                  DirectCast(Setting(f, "nudWasiatWaris1"), NumericUpDown).Value = 1
-                                  DirectCast(Setting(f, "nudWasiatWaris2"), NumericUpDown).Value = 4
-                              End Sub, {1, 1, 9, 1}, "Anak laki - laki", "5/8", "Ibu", "1/8", "Wasiat ke bukan ahli waris", "1/4")
+        Dim quarter = Sub(f As Form)
+                          DirectCast(Setting(f, "rbWasiatWaris1"), RadioButton).Checked = True
+                          DirectCast(Setting(f, "nudWasiatWaris1"), NumericUpDown).Value = 1
+                          DirectCast(Setting(f, "nudWasiatWaris2"), NumericUpDown).Value = 4
+                          DirectCast(Setting(f, "nudJumlahHartaWaris"), NumericUpDown).Value = 800
+                      End Sub
+        Check("Tanpa Mazhab", quarter, {1, 1, 9, 1}, "Anak laki - laki", "5/8", "Ibu", "1/8", "Wasiat ke bukan ahli waris", "1/4")
+        ' The bequest row's two amount columns hold a quarter of the estate.
+        Dim fas = OpenFas()
+        quarter(fas)
+        Calculate(fas, 1, 1, 9, 1)
+        Assert.Equal("200|200", BequestAmounts(Find(Of DataGridView)(fas.pnResultTable)))
+        fas.Close()
+        Dim winWaris = OpenWinWaris()
+        quarter(winWaris)
+        Dim result = CalculateWinWaris(winWaris, 1, 1, 9, 1)
+        Assert.Equal("200|200", BequestAmounts(Find(Of DataGridView)(result.pnResultTable)))
+        result.Close()
+        winWaris.Close()
     End Sub
+
+    Private Shared Function BequestAmounts(ByVal table As DataGridView) As String
+        Dim row = table.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(0).Value) = "Wasiat ke bukan ahli waris")
+        Return row.Cells(6).Value & "|" & row.Cells(7).Value
+    End Function
 
     <Fact>
     Public Sub TheBequestIsLimitedToAThird()

@@ -93,6 +93,7 @@ Public Class WinWarisJobTests
             master.btAddSubCase.PerformClick()
             master.cbbMazhab.Text = "Syafii"
             Find(Of UCBaganKeturunan)(master).nudAyah.Value = 1
+            Find(Of UCBaganKeturunan)(master).nudSuamiAtauIstri.Value = 1
             master.btSave.PerformClick()
         End Using
         master.Close()
@@ -103,6 +104,10 @@ Public Class WinWarisJobTests
         Application.DoEvents()
         Assert.Equal("Syafii", form.cbbMazhab.Text)
         Assert.Equal(1D, Find(Of UCBaganKeturunan)(form).nudAyah.Value)
+        Assert.Equal(1D, Find(Of UCBaganKeturunan)(form).nudSuamiAtauIstri.Value)
+        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included.
+        form.cbbCase.SelectedIndex = 0
+        Assert.Equal("0|0", Find(Of UCBaganKeturunan)(form).nudAyah.Value & "|" & Find(Of UCBaganKeturunan)(form).nudSuamiAtauIstri.Value)
         form.Close()
     End Sub
 

@@ -179,8 +179,8 @@ Partial Public Class FormMain
                 R(1) = 1
                 R(2) = ToStrings(_bequestShare)
                 R(3) = ToStrings(_bequestShare)
-                R(6) = Multiply(_bequestShare, _bequestShareAmount, True)
-                R(7) = Multiply(_bequestShare, _bequestShareAmount, True)
+                R(6) = Multiply(_bequestShare, _shareAmountNetto, True)
+                R(7) = Multiply(_bequestShare, _shareAmountNetto, True)
             End If
             R(4) = Multiply(_bequestShare, 100, True) & "%"
             R(5) = Multiply(_bequestShare, 100, True) & "%"
@@ -378,8 +378,8 @@ Partial Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Only direct children of _UCBaganKeturunan are reset; NumericUpDowns inside nested containers
-    ''' keep their values.
+    ''' The spouse box sits in its group box, not directly in _UCBaganKeturunan, so it is reset on
+    ''' its own.
     ''' </summary>
     Private Sub SetAllNudValuesToZero()
         Dim nud As NumericUpDown = Nothing
@@ -390,6 +390,7 @@ Partial Public Class FormMain
                 nud.Value = 0
             End If
         Next
+        _UCBaganKeturunan.nudSuamiAtauIstri.Value = 0
     End Sub
 
     ''' <summary>

@@ -443,8 +443,8 @@ Partial Public Class FormMain
                 drNewRow(1) = 1
                 drNewRow(2) = CGeneral.Rational.ToStrings(Me._bequestShare)
                 drNewRow(3) = CGeneral.Rational.ToStrings(Me._bequestShare)
-                drNewRow(6) = CGeneral.Rational.Multiply(Me._bequestShare, Me._bequestShareAmount, True)
-                drNewRow(7) = CGeneral.Rational.Multiply(Me._bequestShare, Me._bequestShareAmount, True)
+                drNewRow(6) = CGeneral.Rational.Multiply(Me._bequestShare, Me._shareAmountNetto, True)
+                drNewRow(7) = CGeneral.Rational.Multiply(Me._bequestShare, Me._shareAmountNetto, True)
             End If
             drNewRow(4) = CGeneral.Rational.Multiply(Me._bequestShare, 100, True) & "%"
             drNewRow(5) = CGeneral.Rational.Multiply(Me._bequestShare, 100, True) & "%"
@@ -719,15 +719,16 @@ Partial Public Class FormMain
     Private Sub SetAllNudValuesToZero()
         Dim objNud As NumericUpDown = Nothing
 
-        ' Only direct children of _UCBaganKeturunan are visited, so inputs nested in inner
-        ' containers keep their values. Setting 0 throws ArgumentOutOfRangeException if a
-        ' control's Minimum is above 0.
+        ' The spouse box sits in its group box, not directly in _UCBaganKeturunan, so it is reset
+        ' on its own. Setting 0 throws ArgumentOutOfRangeException if a control's Minimum is
+        ' above 0.
         For Each objControl As Control In Me._UCBaganKeturunan.Controls
             If TypeOf objControl Is NumericUpDown Then
                 objNud = CType(objControl, NumericUpDown)
                 objNud.Value = 0
             End If
         Next
+        Me._UCBaganKeturunan.nudSuamiAtauIstri.Value = 0
 
     End Sub
 

@@ -158,7 +158,8 @@ Public Class FormMasterUjiKasus
     ''' </summary>
     Private Sub Load_OtherSetting(ByVal SubCaseID As Integer)
         'Mazhab
-        cbbMazhab.SelectedValue = CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase WHERE SubCaseID=" & SubCaseID, "")
+        Dim mazhabID As Integer = CCommand.ExecScalar(0, "SELECT MazhabID FROM SubCase WHERE SubCaseID=" & SubCaseID, "1")
+        cbbMazhab.SelectedValue = mazhabID
         Dim bAllow As Boolean = CCommand.ExecScalar(0, "SELECT IsAllowRudd FROM SubCase WHERE SubCaseID=" & SubCaseID, "False")
         If bAllow = True Then
             cbAllowRudd.Checked = True
@@ -456,8 +457,8 @@ Public Class FormMasterUjiKasus
 
             Dim col As New CGeneral.TwoArraylist
             ' The new key is one above the current maximum, so if the largest CaseID is 4 the new
-            ' case gets 5.
-            col.Add("CaseID", CCommand.ExecScalar(0, "SELECT MAX(CaseID) + 1 From [Case]", 0))
+            ' case gets 5. The first case gets 1, since 0 is "Uji Kasus Sendiri".
+            col.Add("CaseID", CCommand.ExecScalar(0, "SELECT MAX(CaseID) + 1 From [Case]", 1))
             col.Add("CaseName", CaseName)
 
             If CCommand.ExecInsertOrUpdate(0, "[Case]", col, CCommand.InsertOrUpdate.Insert, "") = True Then
@@ -479,7 +480,7 @@ Public Class FormMasterUjiKasus
             Dim col As New CGeneral.TwoArraylist
             ' The new key is one above the largest SubCaseID across all cases, not only within
             ' this case.
-            col.Add("SubCaseID", CCommand.ExecScalar(0, "SELECT MAX(SubCaseID) + 1 From SubCase", 0))
+            col.Add("SubCaseID", CCommand.ExecScalar(0, "SELECT MAX(SubCaseID) + 1 From SubCase", 1))
             col.Add("SubCaseName", SubCaseName)
             col.Add("CaseID", CaseID)
 

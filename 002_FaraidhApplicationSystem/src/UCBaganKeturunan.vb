@@ -103,6 +103,12 @@ Public Class UCBaganKeturunan
                             For Each crtlgb As Control In ctrl.Controls
                                 If TypeOf crtlgb Is NumericUpDown Then
                                     objCountrol = CType(crtlgb, NumericUpDown)
+                                    ' A count above 0 chooses the spouse of its row. A 0 in the
+                                    ' row of the spouse that is not chosen changes nothing.
+                                    If (TagID = 6) <> rbSuami.Checked Then
+                                        If Value = 0 Then Exit Sub
+                                        If TagID = 6 Then rbSuami.Checked = True Else rbIstri.Checked = True
+                                    End If
                                     ' Resetting to 0 first means that, when the old value is not
                                     ' 0, ValueChanged still fires for an unchanged count. The host
                                     ' then hears 0 and then the value.
@@ -111,11 +117,9 @@ Public Class UCBaganKeturunan
                                         objCountrol.Value = Value
                                     Else
                                         objCountrol.Value = objCountrol.Maximum
-                                        ' Maximum is read after the radio switch. The switch
-                                        ' changes Maximum through the radio handlers. Example:
-                                        ' wife selected (max 4) and SetValueForNud(6, 5). The
-                                        ' value becomes 4, rbSuami lowers the max to 1, the value
-                                        ' clamps to 1, and 6 with 1 is reported.
+                                        ' The radio already matches TagID, so Maximum is that
+                                        ' spouse's limit. Example: SetValueForNud(6, 5) gives the
+                                        ' value 1, and 6 with 1 is reported.
                                         If TagID = 6 Then
                                             rbSuami.Checked = True
                                             Acceptor2(CallerForm, objCountrol.Tag, objCountrol.Maximum)

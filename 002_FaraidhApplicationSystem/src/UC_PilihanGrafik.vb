@@ -36,13 +36,21 @@ Public Class UC_PilihanGrafik
     End Sub
 
     ''' <summary>
-    ''' Gives the chart form the data and titles, shows it, draws it (the Flash chart draws
-    ''' itself) and hands it to the caller.
+    ''' Gives the chart form the data and titles, shows it and hands it to the caller. A chart
+    ''' drawn on its panel is not kept, so it is drawn each time the panel is painted, the first
+    ''' paint included; drawing refreshes the panel itself, which must not start another drawing.
+    ''' The Flash chart draws itself.
     ''' </summary>
     Private Sub OpenChart(ByVal child As Object, ByVal draw As Boolean)
         child.DATAKIRIMAN(dtGrafik, Judul, JudulSbX, JudulSbY)
+        Dim drawing As Boolean = False
+        If draw Then AddHandler CType(child, Form).Controls.Find("pnTengah", True)(0).Paint, Sub()
+                                                                                         If drawing Then Return
+                                                                                         drawing = True
+                                                                                         child.EXEC_GRAFIK()
+                                                                                         drawing = False
+                                                                                     End Sub
         child.Show()
-        If draw Then child.EXEC_GRAFIK()
         Acceptor(child)
     End Sub
 

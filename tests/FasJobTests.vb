@@ -131,7 +131,6 @@ Public Class FasJobTests
         Assert.Contains("Anak perempuan (2 orang)", IO.File.ReadAllText("tempDataChart.xml"))
         Assert.Equal("Bagian waris", Find(Of AxShockwaveFlashObjects.AxShockwaveFlash)(flash).Variables("TeksJudul3"))
         flash.Close()
-        Console.WriteLine("EN " & form.Enabled & " " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & f.Visible)))
         Assert.True(form.Enabled)
         form.Close()
     End Sub

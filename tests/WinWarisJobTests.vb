@@ -41,7 +41,11 @@ Public Class WinWarisJobTests
         Assert.Contains("> Mazhab yang dipakai : Hanafi", WinWarisText(result))
         Assert.Equal("1/6", WinWarisShares(result)("Ibu"))
         Assert.Contains("Anak laki - laki", IO.File.ReadAllText(result.HTMLFileName))
-        Assert.Contains("BAGIAN HARTA WARIS", IO.File.ReadAllText(result.HTMLTableFileName))
+        ' The summary puts each share under its own column: Furudh, then Ashobah.
+        Dim summary = IO.File.ReadAllText(result.HTMLTableFileName)
+        Assert.Contains("BAGIAN HARTA WARIS", summary)
+        Assert.Contains("<td>Anak laki - laki</td><td>1</td><td>Ashobah</td><td>-</td><td>5/6</td>", summary)
+        Assert.Contains("<td>Ibu</td><td>1</td><td>1/6</td><td>1/6</td><td>-</td>", summary)
         result.Close()
         Assert.True(form.Enabled)
         form.Close()

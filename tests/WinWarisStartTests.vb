@@ -3,7 +3,12 @@ Imports Faraidh_Application_System
 Public Class WinWarisStartTests
     <Fact>
     Public Sub FormMainReadsTheMazhabsCasesAndHeirsFromTheDatabase()
+        ' Starting deletes the temporary files that an earlier run left.
+        Dim leftOver = IO.Path.Combine(IO.Path.GetTempPath(), "WINWARIS", "temp0.htm")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(leftOver))
+        IO.File.WriteAllText(leftOver, "")
         Dim form = OpenWinWaris()
+        Assert.False(IO.File.Exists(leftOver))
         Dim mazhabs = form.cbbMazhab.Items.Cast(Of Object).Select(Function(i) form.cbbMazhab.GetItemText(i)).ToArray()
         Dim cases = form.cbbCase.Items.Cast(Of Object).Select(Function(i) form.cbbCase.GetItemText(i)).ToArray()
         Dim heirs = UCInputJumlahAhliWaris.dtData.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()

@@ -102,7 +102,7 @@ Public Class CInputOutput
         Dim fls1 As Array = System.IO.Directory.GetFiles(GetApplicationDirectoryPath())
         For f = 0 To fls1.Length - 1
             Try
-                fstr = Split(fls1(f), "\")
+                fstr = Split(Replace(fls1(f), IO.Path.DirectorySeparatorChar, "\"), "\")
                 ' Names starting with "temp" or "~$" are deleted; the comparison is
                 ' case-sensitive.
                 If Mid(fstr(fstr.Length - 1), 1, 4) = "temp" Or Mid(fstr(fstr.Length - 1), 1, 2) = "~$" Then File.Delete(fls1(f))
@@ -114,7 +114,7 @@ Public Class CInputOutput
         fls = System.IO.Directory.GetFiles(TempPath)
         For d = 0 To fls.Length - 1
             Try
-                dstr = Split(fls(d), "\")
+                dstr = Split(Replace(fls(d), IO.Path.DirectorySeparatorChar, "\"), "\")
                 If Mid(dstr(dstr.Length - 1), 1, 4) = "temp" Or Mid(dstr(dstr.Length - 1), 1, 2) = "~$" Then File.Delete(fls(d))
             Catch
 

@@ -442,11 +442,11 @@ Partial Public Class FormMain
                 Dim strAshabah As String = ""
                 Dim strFuruud As String = ""
                 If strFiqihAshabah = "Ashobah" Then
-                    strAshabah = "-"
-                    strFuruud = Rational.ToStrings(rOneShareShare)
+                    strFuruud = "-"
+                    strAshabah = Rational.ToStrings(rOneShareShare)
 
-                    If strFuruud = "TIDAK ADA" Then
-                        strFuruud = "-"
+                    If strAshabah = "TIDAK ADA" Then
+                        strAshabah = "-"
                     End If
 
                     ' The totals add the group share, not the per-person share shown in the row.
@@ -457,8 +457,8 @@ Partial Public Class FormMain
                     strFuruud = "-"
 
                 Else
-                    strAshabah = Rational.ToStrings(rSingleHeirsShare)
-                    strFuruud = "-"
+                    strFuruud = Rational.ToStrings(rSingleHeirsShare)
+                    strAshabah = "-"
 
                     AmountFurudh = Rational.Add(AmountFurudh, rOneShareShare)
 
@@ -534,11 +534,11 @@ Partial Public Class FormMain
                 Dim strAshabah As String = ""
                 Dim strFuruud As String = ""
                 If strFiqihAshabah = "Ashobah" Then
-                    strAshabah = "-"
-                    strFuruud = Rational.ToStrings(rOneShareShare)
+                    strFuruud = "-"
+                    strAshabah = Rational.ToStrings(rOneShareShare)
 
-                    If strFuruud = "TIDAK ADA" Then
-                        strFuruud = "-"
+                    If strAshabah = "TIDAK ADA" Then
+                        strAshabah = "-"
                     End If
 
                     AmountAshobah = Rational.Add(AmountAshobah, rOneShareShare)
@@ -548,8 +548,8 @@ Partial Public Class FormMain
                     strFuruud = "-"
 
                 Else
-                    strAshabah = Rational.ToStrings(rSingleHeirsShare)
-                    strFuruud = "-"
+                    strFuruud = Rational.ToStrings(rSingleHeirsShare)
+                    strAshabah = "-"
 
                     AmountFurudh = Rational.Add(AmountFurudh, rOneShareShare)
 

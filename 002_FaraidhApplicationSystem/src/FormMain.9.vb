@@ -478,7 +478,6 @@ Partial Public Class FormMain
 
     Private Sub TentangPembuatToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TentangPembuatToolStripMenuItem.Click
         Dim child As New FormAboutMe(Me)
-        child.Show()
 
         child.Show()
         _currentChildForm = child

@@ -121,10 +121,8 @@ Public Class UCBaganKeturunan
                                         ' spouse's limit. Example: SetValueForNud(6, 5) gives the
                                         ' value 1, and 6 with 1 is reported.
                                         If TagID = 6 Then
-                                            rbSuami.Checked = True
                                             Acceptor2(CallerForm, objCountrol.Tag, objCountrol.Maximum)
                                         Else
-                                            rbIstri.Checked = True
                                             ' The Tag holds 6, so Tag + 1 reports the wife ID 7.
                                             Acceptor2(CallerForm, (objCountrol.Tag + 1), objCountrol.Maximum)
                                         End If

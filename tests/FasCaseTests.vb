@@ -9,9 +9,16 @@ Public Class FasCaseTests
         Dim form = OpenFas()
         form.tsbMasterUjiKasus.PerformClick()
         Dim master = OpenForm(Of FormMasterUjiKasus)()
-        Using d As New Dialogs("Kasus A", "Sub A", "Kasus B", "Sub B")
+        Using d As New Dialogs("Kasus A")
             master.btAddCase.PerformClick()
             master.lbCase.SelectedIndex = 0
+            ' With no sub-case yet, a new mazhab or Ar-Rad choice writes nothing and shows no
+            ' message.
+            master.cbbMazhab.Text = "Hanafi"
+            master.cbAllowRudd.Checked = False
+            Assert.Single(d.Texts)
+        End Using
+        Using d As New Dialogs("Sub A", "Kasus B", "Sub B")
             master.btAddSubCase.PerformClick()
             master.btEditCase.PerformClick()
             master.btEditSubCase.PerformClick()
@@ -74,9 +81,13 @@ Public Class FasCaseTests
         Assert.False(form.cbRudd.Checked)
         Assert.Equal(2D, Tree(form).nudAnakLakiLaki.Value)
         Assert.Equal(1D, Tree(form).nudSuamiAtauIstri.Value)
-        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included.
+        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included, and
+        ' leaves no sub-case to head the results.
         form.cbbCase.SelectedIndex = 0
         Assert.Equal("0|0", Tree(form).nudAnakLakiLaki.Value & "|" & Tree(form).nudSuamiAtauIstri.Value)
+        Calculate(form, 1, 1)
+        Assert.Contains("SUB UJI KASUS : <  >", ResultText(form))
+        Assert.DoesNotContain(Find(Of DataGridView)(form.pnResultTable).Rows.Cast(Of DataGridViewRow)(), Function(r) Convert.ToString(r.Cells(1).Value).Contains("Sub A"))
         form.Close()
     End Sub
 End Class

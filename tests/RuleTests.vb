@@ -61,6 +61,8 @@ Public Class RuleTests
         Check("Tanpa Mazhab", {7, 1, 2, 1}, "Istri", "1/8", "Anak perempuan", "7/8")
         Check("Tanpa Mazhab", Sub(f) DirectCast(Setting(f, "cbRuddToSpouse"), CheckBox).Checked = True, {7, 1, 2, 1}, "Istri", "1/5", "Anak perempuan", "4/5")
         Check("Maliki", {2, 1}, "Anak perempuan", "1/2", "Baitul Maal", "1/2")
+        ' With no heir that can take the return, the rest goes to the treasury.
+        Check("Tanpa Mazhab", {6, 1}, "Suami", "1/2", "Baitul Maal", "1/2")
     End Sub
 
     <Fact>
@@ -90,23 +92,28 @@ Public Class RuleTests
                           DirectCast(Setting(f, "nudJumlahHartaWaris"), NumericUpDown).Value = 800
                       End Sub
         Check("Tanpa Mazhab", quarter, {1, 1, 9, 1}, "Anak laki - laki", "5/8", "Ibu", "1/8", "Wasiat ke bukan ahli waris", "1/4")
-        ' The bequest row's two amount columns hold a quarter of the estate.
+        ' The treasury's share is lessened by the bequest too: the husband, the treasury and the
+        ' bequest take 300, 300 and 200 of 800, in the table and in the text.
         Dim fas = OpenFas()
         quarter(fas)
-        Calculate(fas, 1, 1, 9, 1)
-        Assert.Equal("200|200", BequestAmounts(Find(Of DataGridView)(fas.pnResultTable)))
+        Calculate(fas, 6, 1)
+        Assert.Equal("3/8|300|300", Amounts(Find(Of DataGridView)(fas.pnResultTable), "Baitul Maal"))
+        Assert.Equal("1/4|200|200", Amounts(Find(Of DataGridView)(fas.pnResultTable), "Wasiat ke bukan ahli waris"))
+        Assert.Contains("Baitul Maal, mendapatkan : 3/8", ResultText(fas))
         fas.Close()
         Dim winWaris = OpenWinWaris()
         quarter(winWaris)
-        Dim result = CalculateWinWaris(winWaris, 1, 1, 9, 1)
-        Assert.Equal("200|200", BequestAmounts(Find(Of DataGridView)(result.pnResultTable)))
+        Dim result = CalculateWinWaris(winWaris, 6, 1)
+        Assert.Equal("3/8|300|300", Amounts(Find(Of DataGridView)(result.pnResultTable), "Baitul Maal"))
+        Assert.Equal("1/4|200|200", Amounts(Find(Of DataGridView)(result.pnResultTable), "Wasiat ke bukan ahli waris"))
+        Assert.Contains("Baitul Maal, mendapatkan : 3/8", WinWarisText(result))
         result.Close()
         winWaris.Close()
     End Sub
 
-    Private Shared Function BequestAmounts(ByVal table As DataGridView) As String
-        Dim row = table.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(0).Value) = "Wasiat ke bukan ahli waris")
-        Return row.Cells(6).Value & "|" & row.Cells(7).Value
+    Private Shared Function Amounts(ByVal table As DataGridView, ByVal name As String) As String
+        Dim row = table.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(0).Value) = name)
+        Return row.Cells(2).Value & "|" & row.Cells(6).Value & "|" & row.Cells(7).Value
     End Function
 
     <Fact>

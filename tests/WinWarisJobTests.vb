@@ -70,12 +70,12 @@ Public Class WinWarisJobTests
     <Fact>
     Public Sub ThePieChartTabShowsTheShares()
         Dim form = OpenWinWaris()
-        Dim result = CalculateWinWaris(form, 1, 1, 2, 2)
+        Dim result = CalculateWinWaris(form, 6, 1)
         result.TabControl1.SelectedTab = result.TabPageGrafik
         Application.DoEvents()
         Dim pie = result.pnResultGrafik.Controls.OfType(Of WINWARIS.UCGraphicPie)().Single()
         Dim data = DirectCast(GetType(WINWARIS.UCGraphicPie).GetField("dtGrafik", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pie), DataTable)
-        Assert.Equal({"Anak laki - laki (1 orang)|50", "Anak perempuan (2 orang)|50"}, data.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & CDec(r(1))))
+        Assert.Equal({"Suami (1 orang)|50", "Baitul Maal (1 orang)|50"}, data.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & CDec(r(1))))
         Using d As New Dialogs()
             pie.btPrint.PerformClick()
             pie.btRefresh.PerformClick()
@@ -109,9 +109,14 @@ Public Class WinWarisJobTests
         Assert.Equal("Syafii", form.cbbMazhab.Text)
         Assert.Equal(1D, Find(Of UCBaganKeturunan)(form).nudAyah.Value)
         Assert.Equal(1D, Find(Of UCBaganKeturunan)(form).nudSuamiAtauIstri.Value)
-        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included.
+        ' Going back to "Uji Kasus Sendiri" resets every count, the spouse's included, and
+        ' leaves no sub-case to head the results.
         form.cbbCase.SelectedIndex = 0
         Assert.Equal("0|0", Find(Of UCBaganKeturunan)(form).nudAyah.Value & "|" & Find(Of UCBaganKeturunan)(form).nudSuamiAtauIstri.Value)
+        Dim result = CalculateWinWaris(form, 1, 1)
+        Assert.Contains("SUB UJI KASUS : <  >", WinWarisText(result))
+        Assert.DoesNotContain(Find(Of DataGridView)(result.pnResultTable).Rows.Cast(Of DataGridViewRow)(), Function(r) Convert.ToString(r.Cells(1).Value).Contains("Sub A"))
+        result.Close()
         form.Close()
     End Sub
 

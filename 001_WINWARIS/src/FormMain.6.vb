@@ -179,6 +179,8 @@ Partial Public Class FormMain
                     ' rTotalRevertShare is fixed before any share is changed, so every ratio uses
                     ' the same divisor.
                     ResultAddRow(EResultType.Detail, "Jumlah semua bagian waris adalah : " & Rational.ToStrings(rTotalRevertShare), "")
+                    ' With no heir to take the return, the remainder goes to the treasury.
+                    If CGeneral.Rational.IsZero(rTotalRevertShare) Then SetShares(_treasury, _remain)
 
                     ' run once again through every heir share and add extra share relative to its own share
                     ' this way every heir share get extra share proportionaly to its share

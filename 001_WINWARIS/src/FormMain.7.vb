@@ -19,11 +19,6 @@ Partial Public Class FormMain
 
         shareResult = New CGeneral.Rational(GetShares(_treasury))
         shareBequest = New CGeneral.Rational(GetShares(_bequest))
-        ' A non-zero remainder replaces the treasury's own share, so whatever is left after
-        ' the heirs is shown on the treasury line.
-        If Not CGeneral.Rational.IsZero(_remain) Then
-            shareResult = _remain
-        End If
 
         'makenominal
         If _isShareAmount Then

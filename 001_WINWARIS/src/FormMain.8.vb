@@ -424,12 +424,12 @@ Partial Public Class FormMain
         End If
 
         If cbbCase.Items.Count > 0 Then
-            ' Index 0 is the entry with no test case: sub-cases are hidden, inputs are zeroed and
-            ' Radd goes back to its default (on, not to spouses).
+            ' Index 0 is the entry with no test case: sub-cases are emptied and hidden, inputs are
+            ' zeroed and Radd goes back to its default (on, not to spouses).
             If cbbCase.SelectedIndex <> 0 Then
                 Fill_cbbSubCase(CInt(cbbCase.SelectedValue))
             Else
-                cbbSubCase.Visible = False
+                Fill_cbbSubCase(CInt(cbbCase.SelectedValue))
                 SetAllNudValuesToZero()
                 cbRudd.Checked = True
                 cbRuddToSpouse.Checked = False

@@ -92,6 +92,8 @@ Partial Public Class FormMain
                     Next
 
                     ResultAddRow(EResultType.Detail, "Jumlah semua bagian waris adalah : " & CGeneral.Rational.ToStrings(uppderHandShare), "")
+                    ' With no heir to take the return, the remainder goes to the treasury.
+                    If CGeneral.Rational.IsZero(uppderHandShare) Then SetShares(_treasury, _remain)
                     For intLoop = _firstHeirsIndex To _lastHeirsIndex
                         If _arrayHeirs(intLoop) > 0 AndAlso IsRevertTo(intLoop) Then
                             shares = GetShares(intLoop)
@@ -312,11 +314,6 @@ Partial Public Class FormMain
 
         shares = New CGeneral.Rational(GetShares(_treasury))
         bequest = New CGeneral.Rational(GetShares(_bequest))
-
-        ' A nonzero remainder replaces the stored treasury share in the report.
-        If Not CGeneral.Rational.IsZero(_remain) Then
-            shares = _remain
-        End If
 
         If _isShareAmount Then
             If _bequestShareAmount = 0 Then ' Jika Jumlah tanpa wasiat

@@ -64,12 +64,12 @@ Partial Public Class FormMain
         End If
 
         If cbbCase.Items.Count > 0 Then
-            ' Index 0 means no case is chosen. The sub-case list is hidden, every count is reset
-            ' to zero and Ar-Rad returns to its defaults: rudd on, rudd to spouse off.
+            ' Index 0 means no case is chosen. The sub-case list is emptied and hidden, every count
+            ' is reset to zero and Ar-Rad returns to its defaults: rudd on, rudd to spouse off.
             If cbbCase.SelectedIndex <> 0 Then
                 Fill_cbbSubCase(CType(cbbCase.SelectedValue, Integer))
             Else
-                cbbSubCase.Visible = False
+                Fill_cbbSubCase(CType(cbbCase.SelectedValue, Integer))
 
                 ' Panel2 is disabled only while the values are reset, and it is enabled again
                 ' right after.

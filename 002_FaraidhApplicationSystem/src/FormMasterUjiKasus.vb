@@ -216,7 +216,7 @@ Public Class FormMasterUjiKasus
     End Sub
     Private Sub UpdateRuddChecked()
         ' Writes happen only after load, so binding the lists does not overwrite the stored flags.
-        If cbbSubCase.SelectedValue <> -1 Then
+        If cbbSubCase.SelectedValue IsNot Nothing AndAlso cbbSubCase.SelectedValue <> -1 Then
             If isFormAlreadyLoad = True Then
                 ' The Boolean values are concatenated as text, so the statement holds True or
                 ' False literals.
@@ -228,7 +228,7 @@ Public Class FormMasterUjiKasus
         End If
     End Sub
     Private Sub UpdateMazhab()
-        If cbbSubCase.SelectedValue <> -1 Then
+        If cbbSubCase.SelectedValue IsNot Nothing AndAlso cbbSubCase.SelectedValue <> -1 Then
             If isFormAlreadyLoad = True Then
                 Dim Sql As String = "UPDATE SubCase SET MazhabID=" & cbbMazhab.SelectedValue & " WHERE SubCaseID=" & cbbSubCase.SelectedValue
                 If CCommand.ExecNonQuery(0, Sql) = False Then

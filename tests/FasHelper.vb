@@ -34,6 +34,13 @@ Public Module FasHelper
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' The count the heirs' grid shows for the heir of that name, in either part.
+    ''' </summary>
+    Public Function GridCount(ByVal heir As String) As String
+        Return UCInputJumlahAhliWaris.dtData.Rows.Cast(Of DataRow)().First(Function(r) CStr(r(0)) = heir)(1).ToString()
+    End Function
+
     Public Function ResultText(ByVal form As FormMain) As String
         Return form.pnResultText.Controls.OfType(Of UCResultText)().First().txtResult.Text
     End Function

@@ -4,10 +4,6 @@ Imports Faraidh_Application_System
 ''' 002's jobs, used through FormMain and the forms it opens, as a user would.
 ''' </summary>
 Public Class FasJobTests
-    Private Shared Function GridCount(ByVal heir As String) As String
-        Return UCInputJumlahAhliWaris.dtData.Rows.Cast(Of DataRow)().First(Function(r) CStr(r(0)) = heir)(1).ToString()
-    End Function
-
     <Fact>
     Public Sub TheTreeAndTheGridStayInStep()
         Dim form = OpenFas()

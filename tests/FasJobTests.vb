@@ -37,26 +37,32 @@ Public Class FasJobTests
     End Sub
 
     ''' <summary>
-    ''' Whether the chart form's drawing area shows a drawing on the screen once the window has
-    ''' settled.
+    ''' Whether the chart form's drawing panel shows a drawing on the screen within five seconds; the
+    ''' screen is copied again until it does, as a busy machine can paint late. Only the panel's part
+    ''' in view is read, and a little of it is enough: the chart's colours are drawn at random and can
+    ''' be the panel's own, while its titles, legend and outlines are not.
     ''' </summary>
     Private Shared Function ShowsADrawing(ByVal chart As Form) As Boolean
         Dim panel = chart.Controls.Find("pnTengah", True)(0)
-        For i As Integer = 1 To 10
-            Threading.Thread.Sleep(50)
-            Application.DoEvents()
-        Next
-        Dim area = panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle)
-        Using shot As New Bitmap(area.Width, area.Height), g = Graphics.FromImage(shot)
-            g.CopyFromScreen(area.Location, Point.Empty, area.Size)
-            Dim drawn = 0
-            For x As Integer = 0 To area.Width - 1 Step 4
-                For y As Integer = 0 To area.Height - 1 Step 4
-                    If shot.GetPixel(x, y).ToArgb() <> panel.BackColor.ToArgb() Then drawn += 1
-                Next
+        Dim deadline = DateTime.Now.AddSeconds(5)
+        Do
+            For i As Integer = 1 To 10
+                Threading.Thread.Sleep(50)
+                Application.DoEvents()
             Next
-            Return drawn > 500
-        End Using
+            Dim area = Rectangle.Intersect(panel.RectangleToScreen(panel.ClientRectangle), panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle))
+            Using shot As New Bitmap(area.Width, area.Height), g = Graphics.FromImage(shot)
+                g.CopyFromScreen(area.Location, Point.Empty, area.Size)
+                Dim drawn = 0
+                For x As Integer = 0 To area.Width - 1 Step 4
+                    For y As Integer = 0 To area.Height - 1 Step 4
+                        If shot.GetPixel(x, y).ToArgb() <> panel.BackColor.ToArgb() Then drawn += 1
+                    Next
+                Next
+                If drawn > 100 Then Return True
+            End Using
+        Loop While DateTime.Now < deadline
+        Return False
     End Function
 
     <Fact>

@@ -6,14 +6,46 @@ Imports Faraidh_Application_System
 ''' </summary>
 Public Module FasHelper
     ''' <summary>
+    ''' The database that both parts open beside the program, which here is the test host.
+    ''' </summary>
+    Public ReadOnly Database As String = IO.Path.Combine(Application.StartupPath, "Sistem Waris.mdb")
+
+    ''' <summary>
+    ''' Puts the database script beside the program and deletes the database made from it, so the
+    ''' next start makes it afresh.
+    ''' </summary>
+    Public Sub FreshDatabase()
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sistem Waris.sql"), IO.Path.ChangeExtension(Database, ".sql"), True)
+        IO.File.Delete(Database)
+    End Sub
+
+    ''' <summary>
     ''' Starts FormMain on a database made afresh from its script.
     ''' </summary>
     Public Function OpenFas(Optional ByVal fresh As Boolean = True) As FormMain
-        If fresh Then IO.File.Delete("Sistem Waris.mdb")
+        If fresh Then FreshDatabase()
         Dim form As New FormMain()
         form.Show()
         Application.DoEvents()
         Return form
+    End Function
+
+    ''' <summary>
+    ''' Starts a program from an empty folder, as a shortcut may, where it must still find its
+    ''' database beside the program without a message.
+    ''' </summary>
+    Public Function StartedElsewhere(Of T)(ByVal start As Func(Of T)) As T
+        Dim home = IO.Directory.GetCurrentDirectory()
+        IO.Directory.SetCurrentDirectory(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "elsewhere")).FullName)
+        Try
+            Using d As New Dialogs()
+                Dim started = start()
+                Assert.Empty(d.Texts)
+                Return started
+            End Using
+        Finally
+            IO.Directory.SetCurrentDirectory(home)
+        End Try
     End Function
 
     Public Function Tree(ByVal form As FormMain) As UCBaganKeturunan

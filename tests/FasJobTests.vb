@@ -177,9 +177,9 @@ Public Class FasExportHelpTests
     <Fact>
     Public Sub ClosingCompactsTheDatabase()
         Dim form = OpenFas()
-        IO.File.SetLastWriteTime("Sistem Waris.mdb", New Date(2000, 1, 1))
+        IO.File.SetLastWriteTime(Database, New Date(2000, 1, 1))
         form.Close()
-        Assert.True(IO.File.GetLastWriteTime("Sistem Waris.mdb").Year > 2000)
+        Assert.True(IO.File.GetLastWriteTime(Database).Year > 2000)
         Assert.Empty(IO.Directory.GetFiles(".", "temp*.ldb"))
     End Sub
 End Class

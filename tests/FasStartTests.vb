@@ -3,9 +3,7 @@ Imports Faraidh_Application_System
 Public Class FasStartTests
     <Fact>
     Public Sub FormMainReadsTheMazhabsCasesAndHeirsFromTheDatabase()
-        Dim form As New FormMain()
-        form.Show()
-        Application.DoEvents()
+        Dim form = StartedElsewhere(Function() OpenFas())
         Dim mazhabs = form.cbbMazhab.Items.Cast(Of Object).Select(Function(i) form.cbbMazhab.GetItemText(i)).ToArray()
         Dim cases = form.cbbCase.Items.Cast(Of Object).Select(Function(i) form.cbbCase.GetItemText(i)).ToArray()
         Dim heirs = UCInputJumlahAhliWaris.dtData.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()

@@ -70,17 +70,25 @@ Public Class RuleTests
         Check("Tanpa Mazhab", {1, 1, 2, 1}, "Anak laki - laki", "2/3", "Anak perempuan", "1/3")
         ' Without a son the grandson shares what the daughter leaves with his sisters.
         Check("Tanpa Mazhab", {2, 1, 3, 1, 4, 2}, "Anak perempuan", "1/2", "Cucu laki-laki dari anak laki-laki", "1/4", "Cucu perempuan dari anak laki-laki", "1/4")
+        ' A great-grandson shares with the granddaughters in the same way.
+        Check("Tanpa Mazhab", {4, 1, 5, 1}, "Cucu perempuan dari anak laki-laki", "1/3", "Cicit laki-laki dan dibawahnya", "2/3")
     End Sub
 
     <Fact>
     Public Sub HijabASonExcludesTheBrother()
         Check("Tanpa Mazhab", {1, 1, 16, 1}, "Anak laki - laki", "Semuanya")
+        ' Daughters exclude the maternal siblings, and one full sister leaves the paternal sister
+        ' her sixth.
+        Check("Tanpa Mazhab", {2, 2, 9, 1, 20, 1}, "Anak perempuan", "4/5", "Ibu", "1/5")
+        Check("Tanpa Mazhab", {6, 1, 17, 1, 19, 1}, "Suami", "3/7", "Saudara perempuan seayah seibu", "3/7", "Saudara perempuan seayah", "1/7")
     End Sub
 
     <Fact>
     Public Sub TheGrandfatherWithABrotherByMazhab()
         Check("Hanafi", {10, 1, 16, 1}, "Kakek dari ayah", "Semuanya")
         Check("Syafii", {10, 1, 16, 1}, "Kakek dari ayah", "1/2", "Saudara laki - laki seayah seibu", "1/2")
+        ' With a daughter he shares what she leaves with the brother.
+        Check("Syafii", {10, 1, 2, 1, 16, 1}, "Anak perempuan", "1/2", "Kakek dari ayah", "1/4", "Saudara laki - laki seayah seibu", "1/4")
     End Sub
 
     <Fact>
@@ -92,6 +100,12 @@ Public Class RuleTests
                           DirectCast(Setting(f, "nudJumlahHartaWaris"), NumericUpDown).Value = 800
                       End Sub
         Check("Tanpa Mazhab", quarter, {1, 1, 9, 1}, "Anak laki - laki", "5/8", "Ibu", "1/8", "Wasiat ke bukan ahli waris", "1/4")
+        ' An amount past the Integer range: 600 million bequeathed of 3 billion.
+        Check("Tanpa Mazhab", Sub(f As Form)
+                                  DirectCast(Setting(f, "rbWasiatWaris2"), RadioButton).Checked = True
+                                  DirectCast(Setting(f, "nudJumlahHartaWaris"), NumericUpDown).Value = 3000000000D
+                                  DirectCast(Setting(f, "nudJumlahWasiatWaris"), NumericUpDown).Value = 600000000
+                              End Sub, {1, 1, 9, 1}, "Anak laki - laki", "2/3", "Ibu", "2/15", "Wasiat ke bukan ahli waris", "1/5")
         ' The treasury's share is lessened by the bequest too: the husband, the treasury and the
         ' bequest take 300, 300 and 200 of 800, in the table and in the text.
         Dim fas = OpenFas()

@@ -8,9 +8,9 @@ Public Module WinWarisHelper
     ''' Starts 001's FormMain on a database made afresh from its script.
     ''' </summary>
     Public Function OpenWinWaris(Optional ByVal fresh As Boolean = True) As WINWARIS.FormMain
-        If fresh Then IO.File.Delete("Sistem Waris.mdb")
+        If fresh Then FreshDatabase()
         ' The page template ships beside the program, which here is the test host.
-        IO.File.Copy("ResultHTMLBlank.htm", WINWARIS.CInputOutput.GetApplicationDirectoryPath() & "ResultHTMLBlank.htm", True)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ResultHTMLBlank.htm"), WINWARIS.CInputOutput.GetApplicationDirectoryPath() & "ResultHTMLBlank.htm", True)
         Dim form As New WINWARIS.FormMain()
         form.Show()
         Application.DoEvents()

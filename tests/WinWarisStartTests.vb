@@ -7,7 +7,7 @@ Public Class WinWarisStartTests
         Dim leftOver = IO.Path.Combine(IO.Path.GetTempPath(), "WINWARIS", "temp0.htm")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(leftOver))
         IO.File.WriteAllText(leftOver, "")
-        Dim form = OpenWinWaris()
+        Dim form = StartedElsewhere(Function() OpenWinWaris())
         Assert.False(IO.File.Exists(leftOver))
         Dim mazhabs = form.cbbMazhab.Items.Cast(Of Object).Select(Function(i) form.cbbMazhab.GetItemText(i)).ToArray()
         Dim cases = form.cbbCase.Items.Cast(Of Object).Select(Function(i) form.cbbCase.GetItemText(i)).ToArray()

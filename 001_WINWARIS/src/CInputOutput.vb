@@ -143,12 +143,12 @@ Public Class CInputOutput
             Dim root As String = TempPath & "\Images"
 
             ' Images are copied only when the folder is first created, so an existing folder is
-            ' never refreshed.
+            ' never refreshed. It is created only once the application's Images folder is read.
             If Not System.IO.Directory.Exists(root) Then
                 Dim appdt As String = GetApplicationDirectoryPath() & "\Images"
                 Dim s As String
-                System.IO.Directory.CreateDirectory(root)
                 Dim fls As String() = System.IO.Directory.GetFiles(appdt)
+                System.IO.Directory.CreateDirectory(root)
                 For i = 0 To fls.Length - 1
                     s = fls(i)
                     System.IO.File.Copy(s, root & "\" & System.IO.Path.GetFileName(fls(i)), True)

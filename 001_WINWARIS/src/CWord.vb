@@ -34,7 +34,7 @@ Public Class CWord
         Try
 
             Dim oApp As New Microsoft.Office.Interop.Word.Application()
-            Dim oDoc As New Microsoft.Office.Interop.Word.Document()
+            Dim oDoc As Microsoft.Office.Interop.Word.Document = Nothing
             Dim bCreated As Boolean = False
 
             Try
@@ -95,7 +95,7 @@ Public Class CWord
         Try
 
             Dim oApp As New Microsoft.Office.Interop.Word.Application()
-            Dim oDoc As New Microsoft.Office.Interop.Word.Document()
+            Dim oDoc As Microsoft.Office.Interop.Word.Document = Nothing
             Dim bCreated As Boolean = False
             Dim Rows, Columns As Integer
             Dim StrNumber As System.Text.StringBuilder
@@ -162,7 +162,7 @@ Public Class CWord
         Try
 
             Dim oApp As New Microsoft.Office.Interop.Word.Application()
-            Dim oDoc As New Microsoft.Office.Interop.Word.Document()
+            Dim oDoc As Microsoft.Office.Interop.Word.Document = Nothing
             Dim bCreated As Boolean = False
             Dim Rows, Columns As Integer
             Dim StrNumber As System.Text.StringBuilder
@@ -294,9 +294,9 @@ Public Class CWord
             End If
 
 
-            ' The table is placed right after the title, and the extra row holds the column
-            ' headers.
-            Tables = oDoc.Tables.Add(oApp.ActiveDocument.Range(Last, Last), DGV.Rows.Count + 1, DGV.Columns.Count - CounterHiden, System.Type.Missing, 1)
+            ' The table is placed right after the title, and starts with the row of column
+            ' headers alone; a row is added below for each grid row.
+            Tables = oDoc.Tables.Add(oApp.ActiveDocument.Range(Last, Last), 1, DGV.Columns.Count - CounterHiden, System.Type.Missing, 1)
 
             ' This is the 1-based Word cell index. It moves on only for visible columns, so with
             ' grid columns 0 and 2 visible they land in cells 1 and 2.

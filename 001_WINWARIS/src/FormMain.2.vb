@@ -16,10 +16,10 @@ Partial Public Class FormMain
         CInputOutput.DeleteTempFiles()
 
         ' The database is opened before any of the Fill_ and Load_ calls below, because each of
-        ' them queries it. The path is built from the process working directory, not the folder of
-        ' the executable.
+        ' them queries it. The path is built from the folder of the executable, not the process
+        ' working directory.
         Call Faraidh_Application_System.CConnection.MakeConnection(Faraidh_Application_System.CConnection.ServerType.MsAccess2000, _
-                                        Directory.GetCurrentDirectory() & "/" & _
+                                        CInputOutput.GetApplicationDirectoryPath() & _
                                         "Sistem Waris.mdb", "", "", "")
         FormatColumn_dtResultText()
         FormatColumn_dtResultTabel()

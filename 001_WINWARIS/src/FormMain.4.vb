@@ -54,7 +54,7 @@ Partial Public Class FormMain
 
             Case _daughter
 
-                If heirCount = 1 Then
+                If heirCount > 0 Then
                     Deprive(_siblingM, "adanya anak perempuan")
                 End If
 
@@ -106,7 +106,7 @@ Partial Public Class FormMain
                     ResultAddRow(EResultType.Detail, "Cucu perempuan dari anak laki-laki akan berbagi dengan cucu laki-laki dari anak laki-laki dengan perbandingan 1:2", "26;12;3;4")
 
                 ElseIf _arrayHeirs(_youngerGSon) > 0 Then
-                    shares = CGeneral.Rational.Multiply(GetShares(_gson), _half)
+                    shares = CGeneral.Rational.Multiply(GetShares(_youngerGSon), _half)
                     ResultAddRow(EResultType.Detail, "Cucu perempuan dari anak laki-laki akan berbagi dengan cicit laki-laki dari cucu laki-laki dari anak laki-laki dengan perbandingan 1:2", "26;12;3;4")
 
                 ElseIf _arrayHeirs(_daughter) = 1 Then
@@ -535,7 +535,7 @@ Partial Public Class FormMain
 
                 ' Jika tidak ada saudara laki-laki, hapuskan semua saudara perempuan seayah
 
-                If _arrayHeirs(_brotherF) = 0 AndAlso Not _flagFemaleDescendant Then
+                If heirCount > 1 AndAlso _arrayHeirs(_brotherF) = 0 AndAlso Not _flagFemaleDescendant Then
                     Deprive(_sisterF, "adanya satu atau lebih saudara perempuan seayah seibu dan tidak ada saudara laki-laki seayah (tidak bisa berAshobah)")
                 End If
 

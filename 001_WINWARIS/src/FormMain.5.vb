@@ -188,7 +188,7 @@ Partial Public Class FormMain
             End If
 
             ' Give the remain to the grand father if not having a male descendant but having a female descendant
-            lms = (Not IsVoid(_gfatherF) AndAlso Not IsVoid(_olderGFatherF) AndAlso Not _flagMaleDescendant AndAlso _flagFemaleDescendant)
+            lms = ((Not IsVoid(_gfatherF) OrElse Not IsVoid(_olderGFatherF)) AndAlso Not _flagMaleDescendant AndAlso _flagFemaleDescendant)
             If lms Then
                 If _arrayHeirs(_gfatherF) > 0 Then
                     SetShares(_gfatherF, _toShare)
@@ -268,16 +268,16 @@ Partial Public Class FormMain
             If Not AddsUp() Then
                 ' Exception for father if no male-descendant but have : daughter/granddaughter + one sister or one brother
                 If gis Then
-                    hp = CGeneral.Rational.Add(GetShares(_father), _sixth)
-                    SetShares(_father, CGeneral.Rational.Min(hp, _remain))
+                    hp = CGeneral.Rational.Add(GetShares(_father), CGeneral.Rational.Min(_sixth, _remain))
+                    SetShares(_father, hp)
                 ElseIf lms Then
                     If Not _flagFemaleAgnates Then
                         If _arrayHeirs(_gfatherF) > 0 Then
-                            pg1 = CGeneral.Rational.Add(GetShares(_gfatherF), _sixth)
-                            SetShares(_gfatherF, CGeneral.Rational.Min(pg1, _remain))
+                            pg1 = CGeneral.Rational.Add(GetShares(_gfatherF), CGeneral.Rational.Min(_sixth, _remain))
+                            SetShares(_gfatherF, pg1)
                         ElseIf _arrayHeirs(_olderGFatherF) > 0 Then
-                            pg1 = CGeneral.Rational.Add(GetShares(_olderGFatherF), _sixth)
-                            SetShares(_olderGFatherF, CGeneral.Rational.Min(pg1, _remain))
+                            pg1 = CGeneral.Rational.Add(GetShares(_olderGFatherF), CGeneral.Rational.Min(_sixth, _remain))
+                            SetShares(_olderGFatherF, pg1)
                         End If
                     End If
                 End If
@@ -325,17 +325,17 @@ EndShares:
                 ' The daughter branches test the head count, while the granddaughter branches test
                 ' IsVoid.
                 If _arrayHeirs(_daughter) > 0 AndAlso Not IsVoid(_sister) Then
-                    SetShares(_daughter, pg)
-                    SetShares(_sister, pg)
+                    SetShares(_daughter, CGeneral.Rational.Add(GetShares(_daughter), pg))
+                    SetShares(_sister, CGeneral.Rational.Add(GetShares(_sister), pg))
                 ElseIf _arrayHeirs(_daughter) > 0 AndAlso Not IsVoid(_sisterF) Then
-                    SetShares(_daughter, pg)
-                    SetShares(_sisterF, pg)
+                    SetShares(_daughter, CGeneral.Rational.Add(GetShares(_daughter), pg))
+                    SetShares(_sisterF, CGeneral.Rational.Add(GetShares(_sisterF), pg))
                 ElseIf Not IsVoid(_gdaughter) AndAlso Not IsVoid(_sister) Then
-                    SetShares(_gdaughter, pg)
-                    SetShares(_sister, pg)
+                    SetShares(_gdaughter, CGeneral.Rational.Add(GetShares(_gdaughter), pg))
+                    SetShares(_sister, CGeneral.Rational.Add(GetShares(_sister), pg))
                 ElseIf Not IsVoid(_gdaughter) AndAlso Not IsVoid(_sisterF) Then
-                    SetShares(_gdaughter, pg)
-                    SetShares(_sisterF, pg)
+                    SetShares(_gdaughter, CGeneral.Rational.Add(GetShares(_gdaughter), pg))
+                    SetShares(_sisterF, CGeneral.Rational.Add(GetShares(_sisterF), pg))
                 End If
             End If
 

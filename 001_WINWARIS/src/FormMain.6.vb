@@ -414,7 +414,7 @@ Partial Public Class FormMain
                         ' The fraction is recomputed against net plus bequest. CInt rounds both
                         ' parts to whole numbers, so they must fit in Int32. Example: 400 / 1000
                         ' simplifies to 2/5.
-                        strRational = Rational.ToStrings(Rational.Simplify(New Rational(CInt(Rational.Multiply(rSingleHeirsShare, _shareAmountNetto, True)), CInt(_shareAmountNetto + _bequestShareAmount))))
+                        strRational = Rational.ToStrings(Rational.Simplify(Rational.Multiply(rSingleHeirsShare, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
 
 
                         ' This line is logged for every reported heir whenever a bequest amount
@@ -514,7 +514,7 @@ Partial Public Class FormMain
                         ResultAddRow(EResultType.Detail, "Menurunkan bagian waris " & _htHeirsName.Item(i) & " karena adanya wasiat waris", "")
                         ' As in the group branch, rounding to whole amounts makes this fraction
                         ' approximate when the amount is not a whole number.
-                        strRational = Rational.ToStrings(Rational.Simplify(New Rational(CInt(Rational.Multiply(rSingleHeirsShare, _shareAmountNetto, True)), CInt(_shareAmountNetto + _bequestShareAmount))))
+                        strRational = Rational.ToStrings(Rational.Simplify(Rational.Multiply(rSingleHeirsShare, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
 
 
                         strBuild.Append("> " & _htHeirsName.Item(i) & " (" & iNumberOf & " orang)" & ", bagian warisnya adalah : " & strRational & strPercentText & strBagianWaris & vbCrLf)

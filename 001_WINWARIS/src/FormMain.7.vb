@@ -52,11 +52,10 @@ Partial Public Class FormMain
             strResult &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & CGeneral.Rational.ToStrings(shareResult) & strShare & strShareAmount & vbCrLf
             strResult &= "> Wasiat Waris, sebesar : " & CGeneral.Rational.ToStrings(shareBequest) & strBequestShare & strBequestShareAmount & vbCrLf
         ElseIf _bequestShareAmount <> 0 Then
-            ' The fraction is rebuilt over net plus bequest, so 300 of 1000 prints as 3/10.
-            ' CType to Integer rounds any fractional amount and throws OverflowException above
-            ' Integer.MaxValue.
-            strResult &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CType(CGeneral.Rational.Multiply(shareResult, _shareAmountNetto, True), Integer), CType(_shareAmountNetto + _bequestShareAmount, Integer)))) & strShare & strShareAmount & vbCrLf
-            strResult &= "> Wasiat Waris, sebesar : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CType(_bequestShareAmount, Integer), CType(_shareAmountNetto + _bequestShareAmount, Integer)))) & strBequestShare & strBequestShareAmount & vbCrLf
+            ' The fraction is rebuilt over net plus bequest, so 300 of 1000 prints as 3/10. Any
+            ' fractional amount is rounded.
+            strResult &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(shareResult, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount)) & strShare & strShareAmount & vbCrLf
+            strResult &= "> Wasiat Waris, sebesar : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(_bequestShareAmount, _shareAmountNetto + _bequestShareAmount)) & strBequestShare & strBequestShareAmount & vbCrLf
         Else
             ' A bequest given as a fraction is printed as stored.
             strResult &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & CGeneral.Rational.ToStrings(shareResult) & strShare & strShareAmount & vbCrLf
@@ -93,8 +92,8 @@ Partial Public Class FormMain
         ElseIf _bequestShareAmount <> 0 Then
             ' With a bequest amount, the totals are expressed over net plus bequest. For
             ' example, heirs taking all of a net 900 plus a bequest of 100 give 1000/1000.
-            ResultAddRow(EResultType.Main, "..... Jumlah semua bagian waris : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CType(CGeneral.Rational.Multiply(_runningSum, _shareAmountNetto, True) + _bequestShareAmount, Integer), CType(_shareAmountNetto + _bequestShareAmount, Integer)))), "")
-            ResultAddRow(EResultType.Main, "..... Jumlah sisa : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CType(CGeneral.Rational.Multiply(_remain, _shareAmountNetto, True), Integer), CType(_shareAmountNetto + _bequestShareAmount, Integer)))), "")
+            ResultAddRow(EResultType.Main, "..... Jumlah semua bagian waris : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(_runningSum, _shareAmountNetto, True) + _bequestShareAmount, _shareAmountNetto + _bequestShareAmount)), "")
+            ResultAddRow(EResultType.Main, "..... Jumlah sisa : " & CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(_remain, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount)), "")
         Else
             ' With a fractional bequest and heirs summing below one, the bequest is added to
             ' the sum, and the remainder is one minus both. For example, 1/2 + 1/3 = 5/6
@@ -364,7 +363,9 @@ Partial Public Class FormMain
             Dim fn As String = CInputOutput.TempPath & "Images\" & strImage
             If strDalilAll <> "" AndAlso IO.File.Exists(fn) Then
                 Dim strHeight As Integer
-                strHeight = Drawing.Image.FromFile(fn).Height
+                Using img As Drawing.Image = Drawing.Image.FromFile(fn)
+                    strHeight = img.Height
+                End Using
                 sb.Append("<tr><td style='font-style: italic; text-align: justify; height: " & CType(strHeight + 20, String) & "px'>" & strDalilAll & "</td></tr>")
             Else
                 If strDalilKey <> "" Then

@@ -53,9 +53,7 @@ Partial Public Class FormMain
                     If _bequestShareAmount = 0 Then
                         HeirShare1 = "Semuanya"
                     Else
-                        ' CInt throws OverflowException if netto plus bequest goes past the Int32
-                        ' range, so very large estates stop here.
-                        HeirShare1 = ToStrings(Simplify(New Rational(CInt(_shareAmountNetto), CInt(_shareAmountNetto + _bequestShareAmount))))
+                        HeirShare1 = ToStrings(Simplify(_shareAmountNetto, _shareAmountNetto + _bequestShareAmount))
                     End If
 
                     R(2) = HeirShare1
@@ -90,7 +88,7 @@ Partial Public Class FormMain
                             HeirShare1Percent = Multiply(_arrayShares(I), 100, True) & "%"
                             HeirShare2Percent = Multiply(HeirShare2R, 100, True) & "%"
                         Else
-                            HeirShare2 = ToStrings(Simplify(New Rational(CInt(Multiply(HeirShare2R, _shareAmountNetto, True)), CInt(_shareAmountNetto + _bequestShareAmount))))
+                            HeirShare2 = ToStrings(Simplify(Multiply(HeirShare2R, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
                             HeirShare2Percent = Math.Round((Multiply(HeirShare2R, _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
                         End If
 
@@ -115,8 +113,8 @@ Partial Public Class FormMain
                         ' Example: netto 600, bequest 300 and a group share of 1/2 give an amount
                         ' of 300, so 300/900 = 1/3 and 33.33%. Split between 2 members, that is
                         ' 150 each, 1/6 and 16.67%.
-                        HeirShare1 = ToStrings(Simplify(New Rational(CInt(Multiply(_arrayShares(I), _shareAmountNetto, True)), CInt(_shareAmountNetto + _bequestShareAmount))))
-                        HeirShare2 = ToStrings(Simplify(New Rational(CInt(Multiply(HeirShare1R, _shareAmountNetto, True)), CInt(_shareAmountNetto + _bequestShareAmount))))
+                        HeirShare1 = ToStrings(Simplify(Multiply(_arrayShares(I), _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
+                        HeirShare2 = ToStrings(Simplify(Multiply(HeirShare1R, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
                     End If
 
                     R(2) = HeirShare1
@@ -185,7 +183,7 @@ Partial Public Class FormMain
             R(4) = Multiply(_bequestShare, 100, True) & "%"
             R(5) = Multiply(_bequestShare, 100, True) & "%"
         Else
-            Dim _bequestShareR As Rational = Simplify(New Rational(CInt(_bequestShareAmount), CInt(_shareAmountNetto + _bequestShareAmount)))
+            Dim _bequestShareR As Rational = Simplify(_bequestShareAmount, _shareAmountNetto + _bequestShareAmount)
             Dim HeirShare1 As String = ""
 
             ' The fraction label never shows more than 1/3. The percentage and amount columns

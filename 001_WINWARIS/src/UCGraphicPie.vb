@@ -54,9 +54,12 @@ Public Class UCGraphicPie
         MaksValue = CGeneral.NilaiMaks(dtx, 1)
 
         Dim a As Integer = 0
+        JumlahTotalData = 0
+        MaksData = 0
+        PanjangJudulSumbuY = 0
         For a = 0 To dtx.Rows.Count - 1
-            ' Column 0 is the label and column 1 the value. JumlahTotalData and MaksData keep
-            ' their values between calls, and this loop only adds to them.
+            ' Column 0 is the label and column 1 the value. The total, the maximum and the
+            ' longest label start again from zero on each call.
             JumlahTotalData += dtx.Rows(a).Item(1)
 
             If MaksData < dtx.Rows(a).Item(1) Then
@@ -192,7 +195,7 @@ Public Class UCGraphicPie
     End Function
 
     'Menggambar grafik pie pada panel
-    Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = False)
+    Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = True)
 
         ' The drawing comes from CreateGraphics and is not kept by the panel. Refresh clears the
         ' last drawing, and any repaint erases this one, which is why scroll, dialog and preview
@@ -251,6 +254,8 @@ Public Class UCGraphicPie
 
         'Gambar lingkaran dan keterangannya
         For c = 0 To dtGrafik.Rows.Count - 1
+            ' Values that are all zero have no slices to draw.
+            If JumlahTotalData = 0 Then Exit For
             'Gambar Pie
             p.FillPie(RandomBrush.Item(c), New Rectangle(newPos, recsize), CInt(drawAngle), CInt((dtGrafik.Rows(c).Item(1) / JumlahTotalData) * 360)) 'brush, rectangle, start angle, sweep angle
             p.DrawEllipse(System.Drawing.Pens.Black, New Rectangle(newPos, recsize))
@@ -272,6 +277,9 @@ Public Class UCGraphicPie
 
         If ClearForm Then
             p.Dispose()
+            fnt.Dispose()
+            fnt2.Dispose()
+            fnt3.Dispose()
         End If
     End Sub
 
@@ -311,6 +319,8 @@ Public Class UCGraphicPie
 
         'Gambar lingkaran dan keterangannya
         For c = 0 To dtGrafik.Rows.Count - 1
+            ' Values that are all zero have no slices to draw.
+            If JumlahTotalData = 0 Then Exit For
             'Gambar Pie
             p.FillPie(RandomBrush.Item(c), New Rectangle(newPos, recsize), CInt(drawAngle), CInt((dtGrafik.Rows(c).Item(1) / JumlahTotalData) * 360)) 'brush, rectangle, start angle, sweep angle
             p.DrawEllipse(System.Drawing.Pens.Black, New Rectangle(newPos, recsize))
@@ -408,8 +418,8 @@ Public Class UCGraphicPie
     Private Sub FormGrafikPie_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Dim Step_ As Single = 50
         ' A negative delta scrolls down by 50, and ScrollValue is clamped to
-        ' MinScroll..MaksScroll. Setting Value in code is followed by an explicit SC_Scroll call
-        ' so that the chart is drawn again.
+        ' MinScroll..MaksScroll. Setting Value in code, clamped or not, is followed by an explicit
+        ' SC_Scroll call so that the chart is drawn again.
         If e.Delta < 0 Then
             ScrollValue += Step_
             If ScrollValue <= MaksScroll Then
@@ -418,6 +428,7 @@ Public Class UCGraphicPie
             Else
                 ScrollValue = MaksScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         ElseIf e.Delta > 0 Then
             ScrollValue -= Step_
@@ -427,6 +438,7 @@ Public Class UCGraphicPie
             Else
                 ScrollValue = MinScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         End If
     End Sub

@@ -23,9 +23,9 @@ Public Class CCommand
                 TempFile = GetCurrentDirectory & "\temp" & CGeneral.GetRandomNumber & ".ldb"
             End While
             oAccess = New Access.Application
-            ' Paths are relative to the current working directory, not the executable's folder.
-            oAccess.DBEngine.CompactDatabase(GetCurrentDirectory & "\Sistem Waris.mdb", TempFile)
-            Copy(TempFile, GetCurrentDirectory & "\Sistem Waris.mdb", True)
+            ' The database is the one beside the executable, which FormMain opens.
+            oAccess.DBEngine.CompactDatabase(Application.StartupPath & "\Sistem Waris.mdb", TempFile)
+            Copy(TempFile, Application.StartupPath & "\Sistem Waris.mdb", True)
             File.Delete(TempFile)
         Catch ex As Exception
             ' Errors are swallowed unless IsShowErrorMessage is True, so by default the caller

@@ -650,6 +650,18 @@ Public Class CGeneral
         End Function
 
         ''' <summary>
+        ''' The reduced fraction of two amounts, such as an heir's amount over net plus bequest.
+        ''' Amounts past the Integer range are first divided by ten together, which keeps their ratio.
+        ''' </summary>
+        Public Shared Function Simplify(ByVal Numerator As Decimal, ByVal Denominator As Decimal) As Rational
+            While Math.Abs(Numerator) > Integer.MaxValue OrElse Math.Abs(Denominator) > Integer.MaxValue
+                Numerator /= 10
+                Denominator /= 10
+            End While
+            Return Simplify(New Rational(CInt(Numerator), CInt(Denominator)))
+        End Function
+
+        ''' <summary>
         ''' Reducing a Fraction for example: (2/5) and put the minimum value of Numerator and Denominator to NewMinimumValue. MAKE SURE a/b is a fraction expression like: 5/2 2/5 2/-1
         ''' </summary>
         ''' <remarks>This function cannot directly from exact value to fraction It should be an expression of A/B instead</remarks>

@@ -66,7 +66,7 @@ Partial Public Class FormMain
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        CConnection.MakeConnection(CConnection.ServerType.MsAccess2000, Directory.GetCurrentDirectory & "/Sistem Waris.mdb", "", "", "")
+        CConnection.MakeConnection(CConnection.ServerType.MsAccess2000, Application.StartupPath & "/Sistem Waris.mdb", "", "", "")
 
         FormatColumn_dtResultText()
         FormatColumn_dtResultTabel()

@@ -124,10 +124,10 @@ Partial Public Class FormMain
 
             Case _daughter
 
-                '   If only 1 daughter, siblingM is void (deprived)
+                '   Any daughter makes siblingM void (deprived)
 
                 '   Check on the number of daughter
-                If numHeirs = 1 Then
+                If numHeirs > 0 Then
 
                     '   Deprive siblingM (Lower Ashobah bil ghoir)
                     Deprive(_siblingM, "adanya anak perempuan")
@@ -973,10 +973,10 @@ Partial Public Class FormMain
 
             Case _sister
 
-                ' Deprive SisterF if BrotherF not exist
+                ' Deprive SisterF if two or more sisters and BrotherF not exist
                 ' Hijab Hirman : Jika tidak ada lelaki seayah dan tidak ada Ashobah perempuan
 
-                If _arrayHeirs(_brotherF) = 0 AndAlso Not _flagFemaleDescendant Then
+                If numHeirs > 1 AndAlso _arrayHeirs(_brotherF) = 0 AndAlso Not _flagFemaleDescendant Then
 
                     Deprive(_sisterF, "adanya satu atau lebih saudara perempuan seayah seibu dan tidak ada saudara laki-laki seayah (tidak bisa berAshobah)")
 

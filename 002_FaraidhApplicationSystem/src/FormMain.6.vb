@@ -196,7 +196,7 @@ Partial Public Class FormMain
         End If
 
         'Exception 2: Father's eldest father, etc (possibly get two different shares: share + Ashobah)
-        If ((Not (IsVoid(_gfatherF))) AndAlso (Not IsVoid(_olderGFatherF)) AndAlso (Not _flagMaleDescendant) AndAlso _flagFemaleDescendant) Then
+        If ((Not (IsVoid(_gfatherF)) OrElse (Not IsVoid(_olderGFatherF))) AndAlso (Not _flagMaleDescendant) AndAlso _flagFemaleDescendant) Then
             FlagGFatherExist = True 'Used later.
             ' The nearer grandfather takes precedence over the older one.
             If (_arrayHeirs(_gfatherF) > 0) Then
@@ -288,16 +288,16 @@ Partial Public Class FormMain
         ' above gets another sixth, capped at what remains.
         If (AddsUp() = False) Then
             If (FlagFatherExist) Then
-                FatherGetAll = Rational.Add(GetShares(_father), _sixth)
-                SetShares(_father, Rational.Min(FatherGetAll, _remain))
+                FatherGetAll = Rational.Add(GetShares(_father), Rational.Min(_sixth, _remain))
+                SetShares(_father, FatherGetAll)
             ElseIf (FlagGFatherExist) Then
                 If (Not _flagFemaleAgnates) Then
                     If (_arrayHeirs(_gfatherF) > 0) Then
-                        GFatherGetAll = Rational.Add(GetShares(_gfatherF), _sixth)
-                        SetShares(_gfatherF, Rational.Min(GFatherGetAll, _remain))
+                        GFatherGetAll = Rational.Add(GetShares(_gfatherF), Rational.Min(_sixth, _remain))
+                        SetShares(_gfatherF, GFatherGetAll)
                     ElseIf (_arrayHeirs(_olderGFatherF) > 0) Then
-                        olderGFatherGetAll = Rational.Add(GetShares(_olderGFatherF), _sixth)
-                        SetShares(_olderGFatherF, Rational.Min(olderGFatherGetAll, _remain))
+                        olderGFatherGetAll = Rational.Add(GetShares(_olderGFatherF), Rational.Min(_sixth, _remain))
+                        SetShares(_olderGFatherF, olderGFatherGetAll)
                     End If
                 End If
             End If
@@ -345,17 +345,17 @@ Partial Public Class FormMain
                 ResultAddRow(EResultType.Detail, "Ashobah : Tidak ada Ashobah perempuan")
                 Return True
             ElseIf ((_arrayHeirs(_daughter) > 0) AndAlso (Not IsVoid(_sister))) Then
-                SetShares(_daughter, SisterSHare)
-                SetShares(_sister, SisterSHare)
+                SetShares(_daughter, Rational.Add(GetShares(_daughter), SisterSHare))
+                SetShares(_sister, Rational.Add(GetShares(_sister), SisterSHare))
             ElseIf ((_arrayHeirs(_daughter) > 0) AndAlso (Not IsVoid(_sisterF))) Then
-                SetShares(_daughter, SisterSHare)
-                SetShares(_sisterF, SisterSHare)
+                SetShares(_daughter, Rational.Add(GetShares(_daughter), SisterSHare))
+                SetShares(_sisterF, Rational.Add(GetShares(_sisterF), SisterSHare))
             ElseIf ((Not IsVoid(_gdaughter)) AndAlso (Not IsVoid(_sister))) Then
-                SetShares(_gdaughter, SisterSHare)
-                SetShares(_sister, SisterSHare)
+                SetShares(_gdaughter, Rational.Add(GetShares(_gdaughter), SisterSHare))
+                SetShares(_sister, Rational.Add(GetShares(_sister), SisterSHare))
             ElseIf ((Not IsVoid(_gdaughter)) AndAlso (Not IsVoid(_sisterF))) Then
-                SetShares(_gdaughter, SisterSHare)
-                SetShares(_sisterF, SisterSHare)
+                SetShares(_gdaughter, Rational.Add(GetShares(_gdaughter), SisterSHare))
+                SetShares(_sisterF, Rational.Add(GetShares(_sisterF), SisterSHare))
             End If
 
         End If

@@ -251,8 +251,8 @@ Partial Public Class FormMain
                         ' The fraction is restated against the gross estate too, so 450 out of
                         ' 1000 simplifies to 9/20.
                         sb.Append("> " & _htHeirsName(i) & " (" & score & " orang)" & ", masing-masing bagian warisnya adalah : " & _
-                                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CGeneral.Rational.Multiply(currShares, _
-                                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))) & strSharePercent & strShareAmount & Chr(13) & Chr(10))
+                                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(currShares, _
+                                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount)) & strSharePercent & strShareAmount & Chr(13) & Chr(10))
                     Else
                         ResultAddRow(EResultType.Detail, "Menurunkan bagian waris " & _htHeirsName(i) & " karena adanya wasiat waris", "")
 
@@ -288,8 +288,8 @@ Partial Public Class FormMain
                         ' Same gross-estate restatement as for groups, applied to a single
                         ' person's share.
                         sb.Append("> " & _htHeirsName(i) & " (" & score & " orang)" & ", bagian warisnya adalah : " & _
-                                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CGeneral.Rational.Multiply(shares, _
-                                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))) & strSharePercent & strShareAmount & Chr(13) & Chr(10))
+                                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(shares, _
+                                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount)) & strSharePercent & strShareAmount & Chr(13) & Chr(10))
                     Else
                         ResultAddRow(EResultType.Detail, "Menurunkan bagian waris " & _htHeirsName(i) & " karena adanya wasiat waris", "")
 
@@ -347,13 +347,13 @@ Partial Public Class FormMain
 
             If _bequestShareAmount Then
                 sc &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & _
-                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(CGeneral.Rational.Multiply(shares, _
-                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))) & _
+                CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(CGeneral.Rational.Multiply(shares, _
+                _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount)) & _
                 strSharePercent & strShareAmount & Chr(13) & Chr(10)
 
                 sc &= "> Wasiat Waris, sebesar : " & _
-               CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(New CGeneral.Rational(_bequestShareAmount, _
-               _shareAmountNetto + _bequestShareAmount))) _
+               CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify(_bequestShareAmount, _
+               _shareAmountNetto + _bequestShareAmount)) _
                 & strSharePercentBequest & strShareAmountBequest & Chr(13) & Chr(10)
             Else
                 sc &= "> " & _htHeirsName(_treasury) & ", mendapatkan : " & _

@@ -42,17 +42,15 @@ Partial Public Class FormMain
             ' bequest 100 and running sum 1 give (900 + 100) / 1000 = 1/1.
             Me.ResultAddRow(EResultType.Main, "..... Jumlah semua bagian waris : " + _
                 CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                New CGeneral.Rational( _
-                Convert.ToInt32(CGeneral.Rational.Multiply(Me._runningSum, Me._shareAmountNetto, True) + Me._bequestShareAmount), _
-                Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount)))), "")
+                CGeneral.Rational.Multiply(Me._runningSum, Me._shareAmountNetto, True) + Me._bequestShareAmount, _
+                Me._shareAmountNetto + Me._bequestShareAmount)), "")
             ' The remainder is scaled the same way and has the same denominator, net plus bequest.
             ' For example, remain 1/10, net 900 and bequest 100 give 90/1000, which simplifies to
             ' 9/100.
             Me.ResultAddRow(EResultType.Main, "..... Jumlah sisa : " + _
                 CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                New CGeneral.Rational( _
-                Convert.ToInt32(CGeneral.Rational.Multiply(Me._remain, Me._shareAmountNetto, True)), _
-                Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount)))), "")
+                CGeneral.Rational.Multiply(Me._remain, Me._shareAmountNetto, True), _
+                Me._shareAmountNetto + Me._bequestShareAmount)), "")
 
         Else
             ' With the bequest given as a fraction, the bequest is folded into the total only
@@ -295,9 +293,8 @@ Partial Public Class FormMain
                         ' Net over net plus bequest. For example, net 900 and bequest 100 give
                         ' 9/10 and 90%.
                         strBagianAwalWarisNetto = CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                            New CGeneral.Rational( _
-                            Convert.ToInt32(Me._shareAmountNetto), _
-                            Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount))))
+                            Me._shareAmountNetto, _
+                            Me._shareAmountNetto + Me._bequestShareAmount))
                     End If
 
                     drNewRow(2) = strBagianAwalWarisNetto 'Bagian waris netto yang diterima
@@ -333,9 +330,8 @@ Partial Public Class FormMain
                             strPercentAkhir = CGeneral.Rational.Multiply(shareAkhir, 100, True) & "%"
                         Else
                             strBagianAkhirWarisNetto = CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                           New CGeneral.Rational( _
-                           Convert.ToInt32(CGeneral.Rational.Multiply(shareAkhir, Me._shareAmountNetto, True)), _
-                           Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount))))
+                           CGeneral.Rational.Multiply(shareAkhir, Me._shareAmountNetto, True), _
+                           Me._shareAmountNetto + Me._bequestShareAmount))
                             ' Decimal.Round rounds halves to even by default. For example, 33.335
                             ' becomes 33.34 and 33.325 becomes 33.32.
                             strPercentAkhir = Decimal.Round((CGeneral.Rational.Multiply(shareAkhir, Me._shareAmountNetto, True) / (Me._shareAmountNetto + Me._bequestShareAmount)) * 100, 2) & "%"
@@ -364,13 +360,11 @@ Partial Public Class FormMain
                         strBagianAkhirWarisNetto = shareAkhir.Numerator & "/" & shareAkhir.Denominator
                     Else
                         strBagianAwalWarisNetto = CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                            New CGeneral.Rational( _
-                            Convert.ToInt32(CGeneral.Rational.Multiply(Me._arrayShares(intIdxHeirs), Me._shareAmountNetto, True)), _
-                            Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount))))
+                            CGeneral.Rational.Multiply(Me._arrayShares(intIdxHeirs), Me._shareAmountNetto, True), _
+                            Me._shareAmountNetto + Me._bequestShareAmount))
                         strBagianAkhirWarisNetto = CGeneral.Rational.ToStrings(CGeneral.Rational.Simplify( _
-                            New CGeneral.Rational( _
-                            Convert.ToInt32(CGeneral.Rational.Multiply(shareAkhir, Me._shareAmountNetto, True)), _
-                            Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount))))
+                            CGeneral.Rational.Multiply(shareAkhir, Me._shareAmountNetto, True), _
+                            Me._shareAmountNetto + Me._bequestShareAmount))
                     End If
 
                     drNewRow(2) = strBagianAwalWarisNetto 'Bagian waris netto yang diterima
@@ -453,9 +447,8 @@ Partial Public Class FormMain
             ' The bequest is shown as a fraction of the gross estate. For example, net 800 and
             ' bequest 200 give 1/5.
             stBagianWasiat = CGeneral.Rational.Simplify( _
-                New CGeneral.Rational( _
-                Convert.ToInt32(Me._bequestShareAmount), _
-                Convert.ToInt32(Me._shareAmountNetto + Me._bequestShareAmount)))
+                Me._bequestShareAmount, _
+                Me._shareAmountNetto + Me._bequestShareAmount)
             strBagianWasiat = ""
             ' Above 1/3 the fraction column is capped at "1/3", while the percent and amount
             ' columns keep the real figures. For example, net 600 and bequest 400 show "1/3" next

@@ -97,6 +97,13 @@ Namespace Microsoft.Office.Interop.Excel
         Friend Sub New(ByVal application As Application)
             Worksheets = New Sheets(application)
         End Sub
+
+        ''' <summary>
+        ''' Writes the used cells of the first sheet to the file named.
+        ''' </summary>
+        Public Sub SaveAs(ByVal Filename As Object)
+            Worksheets(1).Save(CStr(Filename))
+        End Sub
     End Class
 
     Public Class Sheets
@@ -160,9 +167,10 @@ Namespace Microsoft.Office.Interop.Excel
         End Function
 
         ''' <summary>
-        ''' Writes the used cells, from the first row and column in use, to "Name.txt".
+        ''' Writes the used cells, from the first row and column in use, to "Name.txt" or the file
+        ''' named.
         ''' </summary>
-        Friend Sub Save()
+        Friend Sub Save(Optional ByVal file As String = Nothing)
             If Values.Count = 0 Then Return
             Dim top As Integer = Values.Keys.Min(Function(p) p.Y), bottom As Integer = Values.Keys.Max(Function(p) p.Y)
             Dim left As Integer = Values.Keys.Min(Function(p) p.X), right As Integer = Values.Keys.Max(Function(p) p.X)
@@ -176,7 +184,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Next
                 lines.Add(String.Join(vbTab, cells))
             Next
-            File.WriteAllLines(Path.Combine(Directory.GetCurrentDirectory(), Name & ".txt"), lines)
+            IO.File.WriteAllLines(If(file, Path.Combine(Directory.GetCurrentDirectory(), Name & ".txt")), lines)
         End Sub
     End Class
 

@@ -56,6 +56,9 @@ Public Class FasCaseTests
             master.btDeleteCase.PerformClick()
         End Using
         Assert.Equal("00", CCommand.ExecScalar(0, "SELECT COUNT(*) FROM SubCase") & CCommand.ExecScalar(0, "SELECT COUNT(*) FROM [Case]"))
+        ' This tree reports its counts to no one, and its random counts still come in.
+        tree.btRandom.PerformClick()
+        Assert.True(tree.Enabled)
         master.Close()
         Assert.True(form.Enabled)
         form.Close()

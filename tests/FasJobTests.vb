@@ -75,6 +75,10 @@ Public Class FasJobTests
         Calculate(form, 1, 1, 9, 1)
         Assert.Contains("> Anak laki - laki (1 orang), bagian warisnya adalah : 5/6 (83.33%). Dengan jumlah = ", ResultText(form))
         Assert.Contains("> Mazhab yang dipakai : Hanafi", ResultText(form))
+        ' With a wife as well, the son's amount has a fraction that starts with a zero.
+        form.nudJumlahHutangPewaris.Value = 199
+        Calculate(form, 7, 1)
+        Assert.Contains("bagian warisnya adalah : 17/24 (70.83%). Dengan jumlah = 709.04", ResultText(form))
         Assert.Equal(8, form.pnResultTable.Controls.OfType(Of DataGridView)().First().ColumnCount)
         Assert.Single(form.pnResultGrafik.Controls.OfType(Of UC_PilihanGrafik)())
         form.Close()
@@ -89,6 +93,9 @@ Public Class FasJobTests
         Click(link)
         Assert.Contains("bagian anak laki-laki sama dengan bagian dua anak perempuan", OpenForm(Of FormToolTip)().txtText.Text)
         OpenForm(Of FormToolTip)().Close()
+        ' Painting the numbers again puts new links in place of the old, which are freed.
+        form.pnResultText.Controls.OfType(Of UCResultText)().First().pbNumber.Refresh()
+        Assert.True(link.IsDisposed)
         form.Close()
     End Sub
 

@@ -147,6 +147,8 @@ Public Class CExcel
                 Worksheet.Range(Range(3, 1), Range(3, ColumnCount)).RowHeight = TitleHeight
             End If
 
+            ' A path given saves the workbook there; with none it is left unsaved for the user.
+            If SaveFilePath <> "" Then Workbook.SaveAs(SaveFilePath)
             Succeed = True
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)

@@ -417,6 +417,10 @@ Public Class UCGraphicPie
 
     Private Sub FormGrafikPie_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Dim Step_ As Single = 50
+        ' No scrolling when the whole chart fits inside SC, where the scroll limit is below zero.
+        If pnTengah.Height < SC.Height Then Exit Sub
+        ' The wheel moves on from where the scroll bar is now, which dragging may have moved.
+        ScrollValue = SC.VerticalScroll.Value
         ' A negative delta scrolls down by 50, and ScrollValue is clamped to
         ' MinScroll..MaksScroll. Setting Value in code, clamped or not, is followed by an explicit
         ' SC_Scroll call so that the chart is drawn again.

@@ -97,6 +97,8 @@ Public Class CExcel
             If TitleHeight <> 0 Then
                 oSheet.Range(oRange(3, 1), oRange(3, nColumns)).RowHeight = TitleHeight
             End If
+            ' A path given saves the workbook there; with none it is left unsaved for the user.
+            If SaveFilePath <> "" Then oBooks.SaveAs(SaveFilePath)
             ' This is set only when every step succeeded. The Finally block then leaves Excel open
             ' and visible for the user, and quits and releases the COM objects only after a
             ' failure.

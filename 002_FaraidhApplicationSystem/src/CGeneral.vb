@@ -60,12 +60,12 @@ Public Class CGeneral
         If (number.Contains(".")) Then
             dec = ","
             numDec = Split(number, ".")(1)
-            numDec = "." & FormatNoPrefix(numDec)
+            numDec = "." & numDec
             number = Split(number, ".")(0)
         ElseIf (number.Contains(",")) Then
             dec = "."
             numDec = Split(number, ",")(1)
-            numDec = "," & FormatNoPrefix(numDec)
+            numDec = "," & numDec
             number = Split(number, ",")(0)
         End If
 
@@ -193,16 +193,21 @@ Public Class CGeneral
 
         Return cleanString.Trim
     End Function
+    ''' <summary>
+    ''' One generator for every pick, so picks made in quick succession still differ.
+    ''' </summary>
+    Private Shared RandomBrush As New Random()
+
     Public Shared Function PICK_RANDOM_BRUSH_COLOR() As Brush
         Dim arr As Array
         arr = BRUSH_COLOR()
 
         'random it
-        Dim r As New Random()
+        Dim r As Random = RandomBrush
         Dim rand As Byte
-        ' The upper bound of Next is exclusive, so the index lies between 0 and 131 and fits the
-        ' Byte.
-        rand = CInt(r.Next(0, 132))
+        ' The upper bound of Next is exclusive, so the index lies between 0 and the last brush
+        ' and fits the Byte.
+        rand = CInt(r.Next(0, arr.Length))
 
         'so random value is selected from arrays
         Return arr(rand)

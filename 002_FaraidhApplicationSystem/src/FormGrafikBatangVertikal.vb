@@ -77,7 +77,7 @@ Public Class FormGrafikBatangVertikal
     End Sub
 
     ''' <summary>
-    ''' The sum and maxima build on the fields' current values, which New sets to zero.
+    ''' The sum and maxima start again from zero on each call.
     ''' </summary>
     Public Sub DATAKIRIMAN(ByVal dtx As DataTable, ByVal judulx As String, ByVal judulsumbux As String, ByVal judulsumbuy As String)
         TxtJudul1.Text = judulx
@@ -89,6 +89,9 @@ Public Class FormGrafikBatangVertikal
         dtGrafik = dtx.Copy()
 
         MaksValue = CGeneral.NilaiMaks(dtx, 1)
+        JumlahTotalData = 0
+        MaksData = 0
+        PanjangJudulSumbuY = 0
 
         For i As Integer = 0 To dtx.Rows.Count - 1
             ' Column 1 must be numeric; the total and maximum are Long, so fractional values are
@@ -178,14 +181,17 @@ Public Class FormGrafikBatangVertikal
         Dim sf As New StringFormat
 
         sf.Alignment = StringAlignment.Center
+        fnt.Dispose()
         fnt = New Font("Verdana", 10, FontStyle.Bold)
         g.DrawString(TxtJudul1.Text, fnt, Brushes.DarkGreen, PosisiXAwalGrafik + (LebarBar / 2), TinggiJudulSumbuX / 3, sf)
 
         sf.Alignment = StringAlignment.Near
+        fnt.Dispose()
         fnt = New Font("Verdana", 8, FontStyle.Bold)
         g.DrawString(TxtSumbuX.Text, fnt, Brushes.Black, PosisiXAwalGrafik + LebarBar + LebarSatuanSumbuX + 10, TinggiJudulSumbuX + TinggiBar - (fnt.Height / 2), sf)
 
         sf.Alignment = StringAlignment.Center
+        fnt.Dispose()
         fnt = New Font("Verdana", 8, FontStyle.Bold)
         g.DrawString(TxtSumbuY.Text, fnt, Brushes.Black, PosisiXAwalGrafik, TinggiJudulSumbuX - fnt.Height - 3, sf)
 
@@ -225,8 +231,9 @@ Public Class FormGrafikBatangVertikal
 
 
         For i = 1 To JumlahTampilanData
-            ' MaksDatatoSumbuX must be nonzero: with zero the ratio is not finite and CLng throws,
-            ' e.g. when every value is zero under "total".
+            ' With a scale maximum of zero, e.g. when every value is zero under "total", the ratio
+            ' is not finite and there are no bars to draw.
+            If MaksDatatoSumbuX = 0 Then Exit For
             Dim LebarKotak As Single = CLng((dtGrafik.Rows(i - 1)(1) / MaksDatatoSumbuX) * PanjangSatuanSumbuX)
 
             g.DrawLine(Pen_Default, PosisiXAwalGrafik, PosisiYAwalGrafik - (TinggiSatuanSumbuY * i) + TinggiSatuan, PosisiXAwalGrafik + LebarKotak, PosisiYAwalGrafik - (TinggiSatuanSumbuY * i) + TinggiSatuan)
@@ -259,6 +266,7 @@ Public Class FormGrafikBatangVertikal
             End If
 
             g.FillRectangle(lgBrush, rcGrafik)
+            lgBrush.Dispose()
 
             ' The percentage is relative to the chosen scale maximum, rounded to 2 decimals; the
             ' label is centred within the bar.
@@ -266,6 +274,8 @@ Public Class FormGrafikBatangVertikal
 
         Next
 
+        fnt.Dispose()
+        sf.Dispose()
         g.Dispose()
 
     End Sub
@@ -368,6 +378,7 @@ Public Class FormGrafikBatangVertikal
         Dim PanjangSatuanSumbuX As Long = LebarSatuanSumbuX * JumlahJarakSumbuX
 
         For i = 1 To JumlahTampilanData
+            If MaksDatatoSumbuX = 0 Then Exit For
             Dim LebarKotak As Single = CLng((dtGrafik.Rows(i - 1)(1) / MaksDatatoSumbuX) * PanjangSatuanSumbuX)
 
             g.DrawLine(Pen_Default, PosisiXAwalGrafik, PosisiYAwalGrafik - (TinggiSatuanSumbuY * i) + TinggiSatuan, PosisiXAwalGrafik + LebarKotak, PosisiYAwalGrafik - (TinggiSatuanSumbuY * i) + TinggiSatuan)
@@ -425,12 +436,14 @@ Public Class FormGrafikBatangVertikal
         ' The wheel scrolls only when the panel is taller than the viewport.
         If pnTengah.Height < SC.Height Then Exit Sub
 
-        ' A fixed 50 px per wheel event, whatever the size of the delta.
+        ' A fixed 50 px per wheel event, whatever the size of the delta, from where the scroll
+        ' bar is now, which dragging may have moved.
         Jumlah_Pergerakan_Scroll = 50
+        ScrollValue = SC.VerticalScroll.Value
 
         If e.Delta < 0 Then
             ScrollValue += Jumlah_Pergerakan_Scroll
-            ' The position is clamped to the range MinScroll to MaksScroll.
+            ' The position is clamped to the range MinScroll to MaksScroll, and redrawn either way.
             If ScrollValue <= MaksScroll Then
                 SC.VerticalScroll.Value = ScrollValue
                 ' Setting Value in code raises no Scroll event, so the redraw is invoked directly.
@@ -438,6 +451,7 @@ Public Class FormGrafikBatangVertikal
             Else
                 ScrollValue = MaksScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         ElseIf e.Delta > 0 Then
             ScrollValue -= Jumlah_Pergerakan_Scroll
@@ -447,6 +461,7 @@ Public Class FormGrafikBatangVertikal
             Else
                 ScrollValue = MinScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         End If
 

@@ -42,8 +42,8 @@ Public Class FormGrafikGarisVertikal
   End Sub
 
   Private Sub FormGrafikGarisVertikal_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    ' This is the only call that passes True, so only here is the Graphics from CreateGraphics
-    ' disposed after the last draw.
+    ' The chart is drawn once more, and its Graphics from CreateGraphics disposed, as on every
+    ' draw.
     GAMBARGRAFIK(True)
     If Not CallerForm Is Nothing Then
       CallerForm.Enabled = True
@@ -55,14 +55,16 @@ Public Class FormGrafikGarisVertikal
   End Sub
 
   ''' <summary>
-  ''' Column 0 holds the row label and column 1 a numeric value. JumlahTotalData and MaksData are
-  ''' only ever added to or raised here, never reset. MaksData starts at 0, so with only negative
-  ''' values it stays 0.
+  ''' Column 0 holds the row label and column 1 a numeric value. JumlahTotalData and MaksData start
+  ''' again from 0 on each call, so with only negative values MaksData stays 0.
   ''' </summary>
   Public Sub DATAKIRIMAN(ByVal dtx As DataTable, ByVal judulx As String, ByVal judulsumbux As String, ByVal judulsumbuy As String)
     TxtJudul1.Text = judulx
     dtGrafik = dtx.Copy
     MaksValue = NilaiMaks(dtx, 1)
+    JumlahTotalData = 0
+    MaksData = 0
+    PanjangJudulSumbuY = 0
 
     For data As Integer = 0 To dtx.Rows.Count - 1
       JumlahTotalData += dtx.Rows(data)(1)
@@ -157,7 +159,7 @@ Public Class FormGrafikGarisVertikal
   ''' Draws straight onto pnTengah through CreateGraphics, so nothing survives a repaint. That is
   ''' why scrolling, the preview dialog and the colour dialog all call this again.
   ''' </summary>
-  Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = False)
+  Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = True)
     ' Refresh repaints the plain background first, clearing the previous drawing before the new
     ' one.
     pnTengah.Refresh()
@@ -166,7 +168,7 @@ Public Class FormGrafikGarisVertikal
     Dim NILAI_TERBESAR As Long = 0
 
     ' If no option is checked, NILAI_TERBESAR stays 0 and every value / NILAI_TERBESAR below has
-    ' no finite result.
+    ' no finite result, so no points are drawn.
     If rbRelatif1.Checked Then
       NILAI_TERBESAR = JumlahTotalData
     ElseIf rbRelatif2.Checked Then
@@ -260,6 +262,12 @@ Public Class FormGrafikGarisVertikal
       'MENGGAMBAR JUDUL SUMBU BATAS DATA
       GrafikCreate.DrawString(Decimal.Round((data * NilaiPembagi), 2, MidpointRounding.AwayFromZero) & vbCrLf & "(" & data * 10 & " %)", FontJudulSumbuX, Brushes.Black, PosisiSumbuX_X + data * JarakPembagi, PosisiAwal_Y + PosisiSumbuY_X + JarakJudulSumbuX, AlignJudulSumbuX)
     Next
+
+    ' With no rows, or a scale maximum of 0, there are no points to place.
+    If JumlahData = 0 OrElse NILAI_TERBESAR = 0 Then
+      If ClearForm Then GrafikCreate.Dispose()
+      Exit Sub
+    End If
 
     'Jumlah besar objek titik
     Dim SizeTitik As Integer = 10   'Pixel
@@ -391,6 +399,9 @@ Public Class FormGrafikGarisVertikal
       GrafikPrint.DrawString(Decimal.Round((data * NilaiPembagi), 2, MidpointRounding.AwayFromZero) & vbCrLf & "(" & data * 10 & " %)", FontJudulSumbuX, Brushes.Black, PosisiSumbuX_X + data * JarakPembagi, PosisiAwal_Y + PosisiSumbuY_X + JarakJudulSumbuX, AlignJudulSumbuX)
     Next
 
+    ' With no rows, or a scale maximum of 0, there are no points to place.
+    If JumlahData = 0 OrElse NILAI_TERBESAR = 0 Then Exit Sub
+
     'Jumlah besar objek titik
     Dim SizeTitik As Integer = 10   'Pixel
 
@@ -499,18 +510,21 @@ Public Class FormGrafikGarisVertikal
   Private Sub FormGrafikGarisVertikal_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseWheel
     ' No scrolling when the whole chart fits inside SC.
     If pnTengah.Height < SC.Height Then Exit Sub
-    ' Each wheel notch moves 50 px, one row step.
+    ' Each wheel notch moves 50 px, one row step, from where the scroll bar is now, which
+    ' dragging may have moved.
     Dim GlobalScrollValue As Single = 50
+    ScrollValue = SC.VerticalScroll.Value
     If e.Delta < 0 Then    'Pergerakan Kebawah
       ScrollValue += GlobalScrollValue
       ' Keeps ScrollValue between MinScroll and MaksScroll. SC_Scroll is called directly to redraw
-      ' after moving. At a limit the value is pinned without a redraw.
+      ' after moving, at a limit too.
       If ScrollValue <= MaksScroll Then
         SC.VerticalScroll.Value = ScrollValue
         SC_Scroll(Nothing, Nothing)
       Else
         ScrollValue = MaksScroll
         SC.VerticalScroll.Value = ScrollValue
+        SC_Scroll(Nothing, Nothing)
       End If
     ElseIf e.Delta > 0 Then  'Pergerakan keatas
       ScrollValue -= GlobalScrollValue
@@ -520,6 +534,7 @@ Public Class FormGrafikGarisVertikal
       Else
         ScrollValue = MinScroll
         SC.VerticalScroll.Value = ScrollValue
+        SC_Scroll(Nothing, Nothing)
       End If
     End If
   End Sub

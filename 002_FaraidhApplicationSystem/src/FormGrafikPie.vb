@@ -65,10 +65,12 @@ Public Class FormGrafikPie
 
         MaksValue = CGeneral.NilaiMaks(dtx, 1)
 
+        JumlahTotalData = 0
+        MaksData = 0
+        PanjangJudulSumbuY = 0
         For ix As Integer = 0 To dtx.Rows.Count - 1
-            ' The totals are added to the existing field values and not reset here, so this should
-            ' be called once per form instance. A zero total with rows present makes each share
-            ' non-finite, and CInt then throws when drawing.
+            ' The totals start again from zero on each call. A zero total with rows present has no
+            ' slices to draw.
             JumlahTotalData += dtx.Rows(ix)(1)
             If MaksData < dtx.Rows(ix)(1) Then MaksData = dtx.Rows(ix)(1)
             If PanjangJudulSumbuY < dtx.Rows(ix)(0).ToString.Length Then PanjangJudulSumbuY = dtx.Rows(ix)(0).ToString.Length
@@ -139,7 +141,7 @@ Public Class FormGrafikPie
         Next
         Return RandomBrush
     End Function
-    Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = False)
+    Private Sub GAMBARGRAFIK(Optional ByVal ClearForm As Boolean = True)
 
         ' Drawing through CreateGraphics is not kept by the panel, so any repaint erases it. That
         ' is why scroll, preview move, resize and close, and the colour dialog all call this
@@ -192,6 +194,7 @@ Public Class FormGrafikPie
         Dim SudutAwal As Single = 0
         Dim ix As Integer
         For ix = 0 To dtGrafik.Rows.Count - 1
+            If JumlahTotalData = 0 Then Exit For
             ' Each sweep is rounded to whole degrees and the next slice starts where the rounded
             ' one ended, so slices never overlap or leave gaps between them. The total can still
             ' miss 360: seven equal values give 51.43, rounded to 51 each, for 357, which leaves a
@@ -208,6 +211,11 @@ Public Class FormGrafikPie
         Next
         CETAK.DrawString("Total : " & JumlahTotalData, fontJudulSumbu, Brushes.Black, TempatdanUkuranX + (UkuranGrafik.Width / 2), TempatdanUkuranY + UkuranGrafik.Height + BatasBawah, FormatTengahan)
         If ClearForm Then CETAK.Dispose()
+        fontJudulGrafik.Dispose()
+        fontJudulSumbu.Dispose()
+        fontTertera.Dispose()
+        formatJudulGrafik.Dispose()
+        FormatTengahan.Dispose()
 
 
     End Sub
@@ -244,6 +252,7 @@ Public Class FormGrafikPie
         Dim SudutAwal As Single = 0
         Dim ix As Integer
         For ix = 0 To dtGrafik.Rows.Count - 1
+            If JumlahTotalData = 0 Then Exit For
             CETAK.FillPie(RandomBrush(ix), New Rectangle(TempatdanUkuran, UkuranGrafik), CInt(SudutAwal), CInt((dtGrafik.Rows(ix)(1) / JumlahTotalData) * 360))
             CETAK.DrawEllipse(Pens.Black, New Rectangle(TempatdanUkuran, UkuranGrafik))
             CETAK.FillRectangle(RandomBrush(ix), New RectangleF(pnTengah.Width - JarakdariKananX, JarakdariatasY + (ix * JarakdariBawahY), LebarRect, TinggiRect))
@@ -253,6 +262,11 @@ Public Class FormGrafikPie
         Next
         CETAK.DrawString("Total : " & JumlahTotalData, fontJudulSumbu, Brushes.Black, TempatdanUkuranX + (UkuranGrafik.Width / 2), TempatdanUkuranY + UkuranGrafik.Height + BatasBawah, FormatTengahan)
         If ClearForm Then CETAK.Dispose()
+        fontJudulGrafik.Dispose()
+        fontJudulSumbu.Dispose()
+        fontTertera.Dispose()
+        formatJudulGrafik.Dispose()
+        FormatTengahan.Dispose()
     End Sub
 
 
@@ -313,17 +327,22 @@ Public Class FormGrafikPie
 
     Private Sub FormGrafikPie_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Dim StepScrollData As Single = 50
-        ' Wheel down gives a negative delta and moves the content further down.
+        ' No scrolling when the whole chart fits inside SC, where the scroll limit is below zero.
+        If pnTengah.Height < SC.Height Then Exit Sub
+        ' Wheel down gives a negative delta and moves the content further down, from where the
+        ' scroll bar is now, which dragging may have moved.
+        ScrollValue = SC.VerticalScroll.Value
         If e.Delta < 0 Then
             ScrollValue += StepScrollData
             If ScrollValue <= MaksScroll Then
                 ' The handler is called directly so the chart is redrawn at the new offset. At a
-                ' limit, the value is clamped to [MinScroll, MaksScroll] without a redraw.
+                ' limit, the value is clamped to [MinScroll, MaksScroll] and redrawn too.
                 SC.VerticalScroll.Value = ScrollValue
                 SC_Scroll(Nothing, Nothing)
             Else
                 ScrollValue = MaksScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         ElseIf e.Delta > 0 Then
             ScrollValue -= StepScrollData
@@ -333,6 +352,7 @@ Public Class FormGrafikPie
             Else
                 ScrollValue = MinScroll
                 SC.VerticalScroll.Value = ScrollValue
+                SC_Scroll(Nothing, Nothing)
             End If
         End If
     End Sub

@@ -121,10 +121,10 @@ Public Class UCBaganKeturunan
                                         ' spouse's limit. Example: SetValueForNud(6, 5) gives the
                                         ' value 1, and 6 with 1 is reported.
                                         If TagID = 6 Then
-                                            Acceptor2(CallerForm, objCountrol.Tag, objCountrol.Maximum)
+                                            If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, objCountrol.Tag, objCountrol.Maximum)
                                         Else
                                             ' The Tag holds 6, so Tag + 1 reports the wife ID 7.
-                                            Acceptor2(CallerForm, (objCountrol.Tag + 1), objCountrol.Maximum)
+                                            If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, (objCountrol.Tag + 1), objCountrol.Maximum)
                                         End If
                                     End If
                                     ' Only one NumericUpDown exists in the spouse group, so the
@@ -148,10 +148,10 @@ Public Class UCBaganKeturunan
                                         ' When Checked actually changes, the checkbox's
                                         ' CheckedChanged handler reports too, so the host can get
                                         ' the same ID twice.
-                                        Acceptor2(CallerForm, objCountrol.Tag, CStr(1))
+                                        If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, objCountrol.Tag, CStr(1))
                                     Else
                                         objCountrol.Checked = False
-                                        Acceptor2(CallerForm, objCountrol.Tag, CStr(0))
+                                        If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, objCountrol.Tag, CStr(0))
                                     End If
                                 End If
                             End If
@@ -170,7 +170,7 @@ Public Class UCBaganKeturunan
                                         ' The stored count differs from the requested one, so the
                                         ' clamped value is reported explicitly. ValueChanged also
                                         ' reports it if the value changed.
-                                        Acceptor2(CallerForm, objCountrol.Tag, CStr(objCountrol.Maximum))
+                                        If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, objCountrol.Tag, CStr(objCountrol.Maximum))
                                     End If
                                     ' Tags are unique, so the first match ends the search.
                                     Exit Sub
@@ -233,6 +233,8 @@ Public Class UCBaganKeturunan
         End If
 
         g.FillPath(grBrush, grPath)
+        grBrush.Dispose()
+        grPath.Dispose()
 
         ' The image is drawn at its own size from the top-left corner, not stretched.
         If Me.BackgroundImage IsNot Nothing Then
@@ -599,7 +601,7 @@ Public Class UCBaganKeturunan
     Private _GradientMode As EnumGradientMode = EnumGradientMode.LinearHorisontal
     <System.ComponentModel.Category("Appearance"), _
     System.ComponentModel.DefaultValue(GetType(EnumGradientMode), _
-    "None"), _
+    "LinearHorisontal"), _
      System.ComponentModel.Description("The gradient mode used to paint the control.")> _
     Public Property GradientMode() As EnumGradientMode
         Get
@@ -673,7 +675,7 @@ Public Class UCBaganKeturunan
                         g.DrawLine(HL, (control2.Left + control2.Right) \ 2, control1.Bottom + 10, (control2.Left + control2.Right) \ 2, control2.Top)
                     Else
                         'Langkah 1:
-                        g.DrawLine(HL, (control1.Left + control1.Right) \ 2, control1.Top - 10, (control1.Left + control1.Right) \ 2, control1.Top - 10)
+                        g.DrawLine(HL, (control1.Left + control1.Right) \ 2, control1.Top, (control1.Left + control1.Right) \ 2, control1.Top - 10)
                         'Langkah 2:
                         g.DrawLine(HL, (control1.Left + control1.Right) \ 2, control1.Top - 10, (control2.Left + control2.Right) \ 2, control1.Top - 10)
                         'Langkah 3:
@@ -712,6 +714,7 @@ Public Class UCBaganKeturunan
                 g.DrawLine(HL, (control2.Left + control2.Right) \ 2, control1.Bottom + 10, (control2.Left + control2.Right) \ 2, control1.Bottom + 10)
                 g.DrawLine(HL, (control2.Left + control2.Right) \ 2, control2.Top, (control2.Left + control2.Right) \ 2, control1.Bottom + 10)
         End Select
+        HL.Dispose()
     End Sub
 
     ''' <summary>
@@ -749,6 +752,7 @@ Public Class UCBaganKeturunan
                 g.DrawLine(HL, control1.Left + nudSuamiAtauIstri.Width \ 2, control1.Bottom, control1.Left + nudSuamiAtauIstri.Width \ 2, control2.Top)
 
         End Select
+        HL.Dispose()
     End Sub
 
 #Region "Event procedure dan property procedure save value."
@@ -999,9 +1003,9 @@ Public Class UCBaganKeturunan
             If rbSuami.Checked Then
                 ' Reported explicitly because ValueChanged does not fire when the drawn count
                 ' equals the old one.
-                Acceptor2(CallerForm, nudSuamiAtauIstri.Tag, nudSuamiAtauIstri.Value)
+                If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, nudSuamiAtauIstri.Tag, nudSuamiAtauIstri.Value)
             Else
-                Acceptor2(CallerForm, nudSuamiAtauIstri.Tag + 1, nudSuamiAtauIstri.Value)
+                If Not Acceptor2 Is Nothing Then Acceptor2(CallerForm, nudSuamiAtauIstri.Tag + 1, nudSuamiAtauIstri.Value)
             End If
             ' The Integer 0 or 1 converts to False or True.
             cbKakekDariAyahDiatasnya.Checked = Random.Next(0, 2)

@@ -43,9 +43,9 @@ Public Class UCResultText
         'Tinggi line.
         LineHeight = FirstLine - txtResult.GetPositionFromCharIndex(txtResult.GetFirstCharIndexFromLine(1)).Y
 
-        ' With too few lines both positions match and LineHeight is 0; the loop below would then
-        ' never end.
-        If LineHeight = 0 Then
+        ' With too few lines both positions match and LineHeight is 0, or the missing third line
+        ' sits at the origin and LineHeight is negative; the loop below would then never end.
+        If LineHeight <= 0 Then
             Exit Sub
         End If
         'Jika tinggi garis 0 berarti kita keluar dari sub ini.
@@ -80,7 +80,10 @@ Public Class UCResultText
     ''' </summary>
     Private Sub DrawLink(ByVal FirstLine As Integer, ByVal FirstIndex As Integer)
 
-        ' Drops labels from the previous paint so they don't pile up.
+        ' Drops labels from the previous paint, and frees them, so they don't pile up.
+        For Each oldLink As Control In txtResult.Controls.Cast(Of Control)().ToList()
+            oldLink.Dispose()
+        Next
         txtResult.Controls.Clear()
         txtResult.Refresh()
         Dim f As Font = txtResult.Font

@@ -39,6 +39,7 @@ Public Class XML
       ' The folder already ends in "\", so FileName must be relative.
       alamatWeb = alamatWeb & FileName
       WB.Navigate(alamatWeb)
+      Return True
 
    End Function
 

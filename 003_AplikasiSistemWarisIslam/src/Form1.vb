@@ -82,6 +82,8 @@ Public Class Form1
             g.DrawLine(pen, CSng((control2.Left + control2.Right) / 2), control1.Top - 10, CSng((control2.Left + control2.Right) / 2), CSng(control2.Top))
 
         End If
+        pen.Dispose()
+        penDash.Dispose()
 
     End Sub
 

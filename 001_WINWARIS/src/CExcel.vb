@@ -1,6 +1,4 @@
-Imports System.Data.OleDb
 Imports micexcel = Microsoft.Office.Interop.Excel
-Imports micWord = Microsoft.Office.Interop.Word
 ' Tambahkan References -> Tab COM -> Microsoft Office [ver] Object Library
 Public Class CExcel
     ''' <summary>
@@ -45,7 +43,6 @@ Public Class CExcel
                 worksheet = Nothing
                 GC.Collect()
                 MsgBox(ex.Message, vbCritical)
-            Finally
             End Try
 
         Catch ex As Exception

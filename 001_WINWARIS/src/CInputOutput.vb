@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Diagnostics
 Imports System.Net
-Imports System.Security
 Public Class CInputOutput
 
     Public Shared TempPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "WINWARIS") & "\"

@@ -5,7 +5,6 @@ Public Class CWord
     ''' </summary>
     Public Shared Sub OpenWord(ByVal FileName As String)
         Dim oApp As New Microsoft.Office.Interop.Word.Application()
-        Dim bMove As Boolean = False
 
         Try
             oApp.Visible = True
@@ -14,7 +13,7 @@ Public Class CWord
             oApp.Documents.Open(FileName)
 
         Catch ex As Exception
-            If oApp IsNot Nothing AndAlso Not bMove Then
+            If oApp IsNot Nothing Then
                 oApp.Quit()
             End If
 
@@ -22,8 +21,6 @@ Public Class CWord
             GC.Collect()
 
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-        Finally
-
         End Try
 
     End Sub
@@ -98,7 +95,7 @@ Public Class CWord
             Dim oDoc As Microsoft.Office.Interop.Word.Document = Nothing
             Dim bCreated As Boolean = False
             Dim Rows, Columns As Integer
-            Dim StrNumber As System.Text.StringBuilder
+            Dim RecordText As System.Text.StringBuilder
 
             Try
                 oApp.Visible = True
@@ -124,17 +121,17 @@ Public Class CWord
                 oDoc.Range().InsertAfter(vbNewLine)
 
                 For fr As Integer = 0 To Rows - 1
-                    StrNumber = New System.Text.StringBuilder
+                    RecordText = New System.Text.StringBuilder
 
                     For fc As Integer = 0 To Columns - 1
                         ' Each record becomes one "ColumnName : value" line per column, followed
                         ' by a blank line.
-                        StrNumber.Append(dt.Columns(fc).ColumnName & " : " & dt.Rows(fr).Item(fc) & vbNewLine)
+                        RecordText.Append(dt.Columns(fc).ColumnName & " : " & dt.Rows(fr).Item(fc) & vbNewLine)
                     Next
 
-                    StrNumber.Append(vbNewLine)
+                    RecordText.Append(vbNewLine)
                     ' There is one Word call per record, so long tables mean many COM round-trips.
-                    oDoc.Range().InsertAfter(StrNumber.ToString)
+                    oDoc.Range().InsertAfter(RecordText.ToString)
                 Next
 
                 bCreated = True
@@ -165,7 +162,7 @@ Public Class CWord
             Dim oDoc As Microsoft.Office.Interop.Word.Document = Nothing
             Dim bCreated As Boolean = False
             Dim Rows, Columns As Integer
-            Dim StrNumber As System.Text.StringBuilder
+            Dim RecordText As System.Text.StringBuilder
 
             Try
                 oApp.Visible = True
@@ -193,18 +190,18 @@ Public Class CWord
                 oDoc.Range().InsertAfter(vbNewLine)
 
                 For fr As Integer = 0 To Rows - 1
-                    StrNumber = New System.Text.StringBuilder
+                    RecordText = New System.Text.StringBuilder
 
                     For fc As Integer = 0 To Columns - 1
                         ' Only visible columns are written, in index order rather than display
                         ' order.
                         If DGV.Columns(fc).Visible Then
-                            StrNumber.Append(DGV.Columns(fc).HeaderText & " : " & DGV.Rows(fr).Cells(fc).Value & vbNewLine)
+                            RecordText.Append(DGV.Columns(fc).HeaderText & " : " & DGV.Rows(fr).Cells(fc).Value & vbNewLine)
                         End If
                     Next
 
-                    StrNumber.Append(vbNewLine)
-                    oDoc.Range().InsertAfter(StrNumber.ToString)
+                    RecordText.Append(vbNewLine)
+                    oDoc.Range().InsertAfter(RecordText.ToString)
                 Next
 
                 bCreated = True
@@ -256,21 +253,19 @@ Public Class CWord
         Dim oApp As New Microsoft.Office.Interop.Word.Application()
         Dim bCreated As Boolean = False
         Dim i As Integer
-        Dim j As Integer
         Dim oDoc As Microsoft.Office.Interop.Word.DocumentClass
-        Dim Range As Integer
-        Dim Tables As Microsoft.Office.Interop.Word.Table
-        Dim Row As Microsoft.Office.Interop.Word.Row
+        Dim CellIndex As Integer
+        Dim Table As Microsoft.Office.Interop.Word.Table
         Dim counter As Integer
 
         Try
-            Dim CounterHiden As Integer = 0
+            Dim CounterHidden As Integer = 0
 
             ' Hidden columns are counted so the table gets only the visible ones. For example, 5
             ' grid columns with 2 hidden give 3 Word columns.
             For i = 0 To DGV.Columns.Count - 1
                 If DGV.Columns(i).Visible = False Then
-                    CounterHiden = CounterHiden + 1
+                    CounterHidden = CounterHidden + 1
                 End If
             Next i
 
@@ -296,43 +291,43 @@ Public Class CWord
 
             ' The table is placed right after the title, and starts with the row of column
             ' headers alone; a row is added below for each grid row.
-            Tables = oDoc.Tables.Add(oApp.ActiveDocument.Range(Last, Last), 1, DGV.Columns.Count - CounterHiden, System.Type.Missing, 1)
+            Table = oDoc.Tables.Add(oApp.ActiveDocument.Range(Last, Last), 1, DGV.Columns.Count - CounterHidden, System.Type.Missing, 1)
 
             ' This is the 1-based Word cell index. It moves on only for visible columns, so with
             ' grid columns 0 and 2 visible they land in cells 1 and 2.
-            Range = 1
+            CellIndex = 1
 
             For counter = 1 To DGV.Columns.Count
                 If DGV.Columns(counter - 1).Visible Then
-                    Tables.Rows(1).Cells(Range).Range.Font.Name = NameRows
-                    Tables.Rows(1).Cells(Range).Range.Font.Size = SizeRows
-                    Tables.Rows(1).Cells(Range).Range.Font.Bold = 1
-                    Tables.Rows(1).Cells(Range).Range.ParagraphFormat.Alignment = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphCenter
-                    Tables.Rows(1).Cells(Range).Range.Borders.Enable = 1
-                    Tables.Rows(1).Cells(Range).Range.Text = DGV.Columns(counter - 1).HeaderText
-                    Tables.Rows(1).Cells(Range).VerticalAlignment = Microsoft.Office.Interop.Word.WdCellVerticalAlignment.wdCellAlignVerticalCenter
-                    Tables.Rows(1).Cells(Range).Range.ParagraphFormat.SpaceBefore = 1
-                    Tables.Rows(1).Cells(Range).Range.ParagraphFormat.SpaceAfter = 0
-                    Range = Range + 1
+                    Table.Rows(1).Cells(CellIndex).Range.Font.Name = NameRows
+                    Table.Rows(1).Cells(CellIndex).Range.Font.Size = SizeRows
+                    Table.Rows(1).Cells(CellIndex).Range.Font.Bold = 1
+                    Table.Rows(1).Cells(CellIndex).Range.ParagraphFormat.Alignment = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphCenter
+                    Table.Rows(1).Cells(CellIndex).Range.Borders.Enable = 1
+                    Table.Rows(1).Cells(CellIndex).Range.Text = DGV.Columns(counter - 1).HeaderText
+                    Table.Rows(1).Cells(CellIndex).VerticalAlignment = Microsoft.Office.Interop.Word.WdCellVerticalAlignment.wdCellAlignVerticalCenter
+                    Table.Rows(1).Cells(CellIndex).Range.ParagraphFormat.SpaceBefore = 1
+                    Table.Rows(1).Cells(CellIndex).Range.ParagraphFormat.SpaceAfter = 0
+                    CellIndex = CellIndex + 1
                 End If
             Next
 
             ' Row 1 is the header, so grid row i-1 is written to table row i+1.
             For i = 1 To DGV.Rows.Count
-                Range = 1
-                Row = Tables.Rows.Add()
+                CellIndex = 1
+                Table.Rows.Add()
 
                 For counter = 1 To DGV.Columns.Count
                     If DGV.Columns(counter - 1).Visible Then
-                        Tables.Rows(i + 1).Cells(Range).Range.Borders.Enable = 1
-                        Tables.Rows(i + 1).Cells(Range).Range.Font.Name = NameRows
-                        Tables.Rows(i + 1).Cells(Range).Range.Font.Size = SizeRows
-                        Tables.Rows(i + 1).Cells(Range).Range.ParagraphFormat.Alignment = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphLeft
+                        Table.Rows(i + 1).Cells(CellIndex).Range.Borders.Enable = 1
+                        Table.Rows(i + 1).Cells(CellIndex).Range.Font.Name = NameRows
+                        Table.Rows(i + 1).Cells(CellIndex).Range.Font.Size = SizeRows
+                        Table.Rows(i + 1).Cells(CellIndex).Range.ParagraphFormat.Alignment = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphLeft
                         ' Convert.ToString turns a Nothing cell value into an empty cell.
-                        Tables.Rows(i + 1).Cells(Range).Range.Text = Convert.ToString(DGV.Rows(i - 1).Cells(counter - 1).Value)
-                        Tables.Rows(i + 1).Cells(Range).Range.ParagraphFormat.SpaceBefore = 1
-                        Tables.Rows(i + 1).Cells(Range).Range.ParagraphFormat.SpaceAfter = 0
-                        Range = Range + 1
+                        Table.Rows(i + 1).Cells(CellIndex).Range.Text = Convert.ToString(DGV.Rows(i - 1).Cells(counter - 1).Value)
+                        Table.Rows(i + 1).Cells(CellIndex).Range.ParagraphFormat.SpaceBefore = 1
+                        Table.Rows(i + 1).Cells(CellIndex).Range.ParagraphFormat.SpaceAfter = 0
+                        CellIndex = CellIndex + 1
                     End If
                 Next
             Next

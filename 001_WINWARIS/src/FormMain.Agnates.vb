@@ -1,21 +1,5 @@
-Imports System.Data.OleDb
-Imports excel = Microsoft.Office.Interop.Excel
-Imports System.Data.Common
-
-
 Partial Public Class FormMain
     Inherits Form
-
-    ' Agnate Definitions
-
-    'Heirs Data
-
-    'General Shares Information
-
-    'Data credentials for all Processes 
-
-    'Heirs Index
-
 
 #Region "Determine Agnates Rules"
 

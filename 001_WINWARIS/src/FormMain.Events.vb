@@ -1,6 +1,3 @@
-Imports LibCustomControl
-Imports LIBCOMMON.CGeneral
-Imports LIBCOMMON.CGeneral.Rational
 Partial Public Class FormMain
     Inherits Form
 
@@ -37,112 +34,112 @@ Partial Public Class FormMain
             R(0) = _htHeirsName(I) ' heirName
             R(1) = _arrayHeirs(I)  ' heirCount
 
-            Dim HeirShare1, HeirShare2, HeirShare1Percent, HeirShare2Percent As String
+            Dim HeirShareTotal, HeirShareEach, HeirShareTotalPercent, HeirShareEachPercent As String
 
             ' An heir with no members or with a zero share falls to the "Tidak Ada" row below.
             If R(1) > 0 AndAlso _arrayShares(I).Numerator <> 0 Then
                 ' A share of 1/1 means this heir group takes the whole net estate.
                 If _arrayShares(I).Numerator = 1 AndAlso _arrayShares(I).Denominator = 1 Then
-                    HeirShare1 = ""
-                    HeirShare2 = ""
+                    HeirShareTotal = ""
+                    HeirShareEach = ""
 
                     ' With no bequest amount the share is shown as text. With a bequest, every
                     ' fraction and percentage is measured against netto plus bequest, so the
                     ' bequest and heir rows add up to one base. Example: netto 600 and bequest 300
                     ' give 600/900 = 2/3 and 66.67%.
                     If _bequestShareAmount = 0 Then
-                        HeirShare1 = "Semuanya"
+                        HeirShareTotal = "Semuanya"
                     Else
-                        HeirShare1 = ToStrings(Simplify(_shareAmountNetto, _shareAmountNetto + _bequestShareAmount))
+                        HeirShareTotal = ToStrings(Simplify(_shareAmountNetto, _shareAmountNetto + _bequestShareAmount))
                     End If
 
-                    R(2) = HeirShare1
+                    R(2) = HeirShareTotal
 
-                    HeirShare1Percent = ""
-                    HeirShare2Percent = ""
+                    HeirShareTotalPercent = ""
+                    HeirShareEachPercent = ""
 
                     If _bequestShareAmount = 0 Then
-                        HeirShare1Percent = "100%"
+                        HeirShareTotalPercent = "100%"
                     Else
-                        HeirShare1Percent = Math.Round(((_shareAmountNetto / (_shareAmountNetto + _bequestShareAmount)) * 100), 2) & "%"
+                        HeirShareTotalPercent = Math.Round(((_shareAmountNetto / (_shareAmountNetto + _bequestShareAmount)) * 100), 2) & "%"
                     End If
 
                     ' With one member, the group share and the per-person share are the same, so
                     ' columns 3 to 7 repeat the group values.
                     If R(1) = 1 Then
-                        R(3) = HeirShare1
-                        R(4) = HeirShare1Percent
-                        R(5) = HeirShare1Percent
+                        R(3) = HeirShareTotal
+                        R(4) = HeirShareTotalPercent
+                        R(5) = HeirShareTotalPercent
                         R(6) = _shareAmountNetto
                         R(7) = _shareAmountNetto
                     Else
                         ' The per-person share is the group share divided by the member count.
                         ' Example: 1/2 split among 2 heirs gives 1/4 each.
-                        Dim HeirShare2R As New Rational(1, _arrayHeirs(I))
+                        Dim HeirShareEachR As New Rational(1, _arrayHeirs(I))
 
-                        HeirShare2R = Multiply(HeirShare2R, _arrayShares(I))
+                        HeirShareEachR = Multiply(HeirShareEachR, _arrayShares(I))
 
 
                         If _bequestShareAmount = 0 Then
-                            HeirShare2 = HeirShare2R.Numerator & "/" & HeirShare2R.Denominator
-                            HeirShare1Percent = Multiply(_arrayShares(I), 100, True) & "%"
-                            HeirShare2Percent = Multiply(HeirShare2R, 100, True) & "%"
+                            HeirShareEach = HeirShareEachR.Numerator & "/" & HeirShareEachR.Denominator
+                            HeirShareTotalPercent = Multiply(_arrayShares(I), 100, True) & "%"
+                            HeirShareEachPercent = Multiply(HeirShareEachR, 100, True) & "%"
                         Else
-                            HeirShare2 = ToStrings(Simplify(Multiply(HeirShare2R, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
-                            HeirShare2Percent = Math.Round((Multiply(HeirShare2R, _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
+                            HeirShareEach = ToStrings(Simplify(Multiply(HeirShareEachR, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
+                            HeirShareEachPercent = Math.Round((Multiply(HeirShareEachR, _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
                         End If
 
-                        R(3) = HeirShare2
-                        R(4) = HeirShare1Percent
-                        R(5) = HeirShare2Percent
+                        R(3) = HeirShareEach
+                        R(4) = HeirShareTotalPercent
+                        R(5) = HeirShareEachPercent
                         ' Column 6 holds the group amount and column 7 the amount for each member;
                         ' both come from the net estate, not from netto plus bequest.
                         R(6) = Multiply(_arrayShares(I), _shareAmountNetto, True)
-                        R(7) = Multiply(HeirShare2R, _shareAmountNetto, True)
+                        R(7) = Multiply(HeirShareEachR, _shareAmountNetto, True)
                     End If
                 Else
-                    Dim HeirShare1R As New Rational(1, _arrayHeirs(I))
-                    HeirShare1R = Multiply(HeirShare1R, _arrayShares(I))
-                    HeirShare1 = ""
-                    HeirShare2 = ""
+                    Dim HeirShareEachR As New Rational(1, _arrayHeirs(I))
+                    HeirShareEachR = Multiply(HeirShareEachR, _arrayShares(I))
+                    HeirShareTotal = ""
+                    HeirShareEach = ""
 
                     If _bequestShareAmount = 0 Then
-                        HeirShare1 = _arrayShares(I).Numerator & "/" & _arrayShares(I).Denominator
-                        HeirShare2 = HeirShare1R.Numerator & "/" & HeirShare1R.Denominator
+                        HeirShareTotal = _arrayShares(I).Numerator & "/" & _arrayShares(I).Denominator
+                        HeirShareEach = HeirShareEachR.Numerator & "/" & HeirShareEachR.Denominator
                     Else
                         ' Example: netto 600, bequest 300 and a group share of 1/2 give an amount
                         ' of 300, so 300/900 = 1/3 and 33.33%. Split between 2 members, that is
                         ' 150 each, 1/6 and 16.67%.
-                        HeirShare1 = ToStrings(Simplify(Multiply(_arrayShares(I), _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
-                        HeirShare2 = ToStrings(Simplify(Multiply(HeirShare1R, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
+                        HeirShareTotal = ToStrings(Simplify(Multiply(_arrayShares(I), _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
+                        HeirShareEach = ToStrings(Simplify(Multiply(HeirShareEachR, _shareAmountNetto, True), _shareAmountNetto + _bequestShareAmount))
                     End If
 
-                    R(2) = HeirShare1
+                    R(2) = HeirShareTotal
 
-                    HeirShare1Percent = ""
-                    HeirShare2Percent = ""
+                    HeirShareTotalPercent = ""
+                    HeirShareEachPercent = ""
 
                     If _bequestShareAmount = 0 Then
-                        HeirShare1Percent = Multiply(_arrayShares(I), 100, True) & "%"
-                        HeirShare2Percent = Multiply(HeirShare1R, 100, True) & "%"
+                        HeirShareTotalPercent = Multiply(_arrayShares(I), 100, True) & "%"
+                        HeirShareEachPercent = Multiply(HeirShareEachR, 100, True) & "%"
                     Else
-                        HeirShare1Percent = Math.Round((Multiply(_arrayShares(I), _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
-                        HeirShare2Percent = Math.Round((Multiply(HeirShare1R, _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
+                        HeirShareTotalPercent = Math.Round((Multiply(_arrayShares(I), _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
+                        HeirShareEachPercent = Math.Round((Multiply(HeirShareEachR, _shareAmountNetto, True) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
                     End If
 
 
                     If R(1) = 1 Then
-                        R(3) = HeirShare1
-                        R(4) = HeirShare1Percent
-                        R(5) = HeirShare2Percent
+                        R(3) = HeirShareTotal
+                        R(4) = HeirShareTotalPercent
+                        R(5) = HeirShareEachPercent
                         R(6) = Multiply(_arrayShares(I), _shareAmountNetto, True)
                         R(7) = Multiply(_arrayShares(I), _shareAmountNetto, True)
                     Else
-                        R(3) = HeirShare2
-                        R(4) = HeirShare1Percent
-                        R(5) = HeirShare2Percent
+                        R(3) = HeirShareEach
+                        R(4) = HeirShareTotalPercent
+                        R(5) = HeirShareEachPercent
                         R(6) = Multiply(_arrayShares(I), _shareAmountNetto, True)
-                        R(7) = Multiply(HeirShare1R, _shareAmountNetto, True)
+                        R(7) = Multiply(HeirShareEachR, _shareAmountNetto, True)
                     End If
                 End If
             Else
@@ -184,24 +181,24 @@ Partial Public Class FormMain
             R(5) = Multiply(_bequestShare, 100, True) & "%"
         Else
             Dim _bequestShareR As Rational = Simplify(_bequestShareAmount, _shareAmountNetto + _bequestShareAmount)
-            Dim HeirShare1 As String = ""
+            Dim HeirShareTotal As String = ""
 
             ' The fraction label never shows more than 1/3. The percentage and amount columns
             ' below use the actual ratio.
             If IsGreater(_bequestShareR, New Rational(1, 3)) Then
-                HeirShare1 = "1/3"
+                HeirShareTotal = "1/3"
             Else
-                HeirShare1 = ToStrings(_bequestShareR)
+                HeirShareTotal = ToStrings(_bequestShareR)
             End If
 
-            Dim HeirShare1Percent As String = Math.Round(((_bequestShareAmount) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
+            Dim HeirShareTotalPercent As String = Math.Round(((_bequestShareAmount) / (_shareAmountNetto + _bequestShareAmount)) * 100, 2) & "%"
 
             R(0) = "Wasiat ke bukan ahli waris"
             R(1) = 1
-            R(2) = HeirShare1
-            R(3) = HeirShare1
-            R(4) = HeirShare1Percent
-            R(5) = HeirShare1Percent
+            R(2) = HeirShareTotal
+            R(3) = HeirShareTotal
+            R(4) = HeirShareTotalPercent
+            R(5) = HeirShareTotalPercent
             R(6) = _bequestShareAmount
             R(7) = _bequestShareAmount
         End If
@@ -234,10 +231,7 @@ Partial Public Class FormMain
     ''' Must run before CollectingInput and Process for every case. Otherwise the running sum, the
     ''' remainder and the descendant and agnate flags from the previous case carry over.
     ''' </summary>
-    Private Sub ReinializeVariable()
-        Me._runningSum = Nothing
-        Me._remain = Nothing
-
+    Private Sub ReinitializeVariable()
         Me._runningSum = _none
         Me._remain = _whole
 
@@ -316,7 +310,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UjiKasusToolStripMenuItem.Click
-        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub1)
+        Dim frmM As New FormMasterUjiKasus(Me, AddressOf SetCurrentChildForm)
         frmM.Show()
 
         _currentChildForm = frmM
@@ -339,7 +333,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub1)
+        Dim frmM As New FormMasterUjiKasus(Me, AddressOf SetCurrentChildForm)
         frmM.Show()
 
         _currentChildForm = frmM
@@ -349,7 +343,7 @@ Partial Public Class FormMain
         Application.Exit()
     End Sub
 
-    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRudd.CheckedChanged
+    Private Sub cbRudd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRudd.CheckedChanged
         If cbRudd.Checked = True Then
             ' The flag follows the checkbox, including changes made in code by the school
             ' selection or Load_OtherSetting.
@@ -359,7 +353,7 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    Private Sub cb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRuddToSpouse.CheckedChanged
+    Private Sub cbRuddToSpouse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRuddToSpouse.CheckedChanged
         If cbRuddToSpouse.Checked = True Then
             _isAllowRuddToSpouses = True
         Else
@@ -488,7 +482,7 @@ Partial Public Class FormMain
 
 
     Private Sub btProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btProcess.Click
-        If SValidateInput() = False Then
+        If ValidateInput() = False Then
             Exit Sub
         End If
 
@@ -497,14 +491,14 @@ Partial Public Class FormMain
         _dtResultGraphic.Rows.Clear()
 
         ' Results are cleared once per click, but variables are reset before every Process call.
-        ReinializeVariable()
+        ReinitializeVariable()
 
         CollectingInput()
         Process()
     End Sub
 
     Private Sub LLProcess1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LLProcess1.LinkClicked
-        If SValidateInput() = False Then
+        If ValidateInput() = False Then
             Exit Sub
         End If
 
@@ -518,7 +512,7 @@ Partial Public Class FormMain
         For I As Integer = 1 To cbbCase.Items.Count - 1
             cbbCase.SelectedIndex = I
 
-            ReinializeVariable()
+            ReinitializeVariable()
 
             CollectingInput()
             Process()
@@ -527,7 +521,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub LLProcess2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LLProcess2.LinkClicked
-        If SValidateInput() = False Then
+        If ValidateInput() = False Then
             Exit Sub
         End If
 
@@ -545,7 +539,7 @@ Partial Public Class FormMain
                 cbbSubCase.SelectedIndex = R.Next(0, cbbSubCase.Items.Count)
             End If
 
-            ReinializeVariable()
+            ReinitializeVariable()
 
             CollectingInput()
             Process()
@@ -553,7 +547,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub LLProcess3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LLProcess3.LinkClicked
-        If SValidateInput() = False Then
+        If ValidateInput() = False Then
             Exit Sub
         End If
 
@@ -570,7 +564,7 @@ Partial Public Class FormMain
             For J As Integer = 0 To cbbSubCase.Items.Count - 1
                 cbbSubCase.SelectedIndex = J
 
-                ReinializeVariable()
+                ReinitializeVariable()
 
                 CollectingInput()
                 Process()
@@ -653,7 +647,7 @@ Partial Public Class FormMain
 #End Region
 
     Private Sub tsbMasterUjiKasus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbMasterUjiKasus.Click
-        Dim frmM As New FormMasterUjiKasus(Me, AddressOf AcceptSub1)
+        Dim frmM As New FormMasterUjiKasus(Me, AddressOf SetCurrentChildForm)
         frmM.Show()
 
         _currentChildForm = frmM

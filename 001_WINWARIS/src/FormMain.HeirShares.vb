@@ -1,6 +1,3 @@
-Imports CustomControl
-Imports System.Data.OleDb
-
 Partial Public Class FormMain
     Inherits Form
 

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports WINWARIS.CGeneral
-Imports WINWARIS.UCInputJumlahAhliWaris
 
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
@@ -40,6 +38,7 @@ Partial Public Class FormMain
 
 #End Region
     Private _whole As Rational = New Rational(1, 1)
+    ' A Rational constant with value zero
     Private _none As Rational = New Rational(0, 1)
     Private _half As Rational = New Rational(1, 2)
     Private _third As Rational = New Rational(1, 3)
@@ -50,12 +49,12 @@ Partial Public Class FormMain
     Private _toShare As Rational = New Rational(-1, 1)
     Private _isFormAlreadyLoad As Boolean = False
     ''' <summary>
-    ''' The family-tree control reports count changes through AcceptSub2, which copies them into the
-    ''' input table. The table control made in Form1_Load reports edits back through AcceptSub3.
+    ''' The family-tree control reports count changes through AcceptTreeCount, which copies them into the
+    ''' input table. The table control made in FormMain_Load reports edits back through AcceptGridCount.
     ''' Both callbacks match heirs by name, so HeirsName values must be unique.
     ''' </summary>
     Private _UCBaganKeturunan As UCBaganKeturunan = _
-            New UCBaganKeturunan(AddressOf AcceptSub2)
+            New UCBaganKeturunan(AddressOf AcceptTreeCount)
 
     Private _dtResultText As DataTable = New DataTable()
     Private _dtResultTabel As DataTable = New DataTable()
@@ -68,21 +67,34 @@ Partial Public Class FormMain
     ''' Both arrays have 30 slots, indices 0 to 29. Index 29 is fixed as _treasury, and index 0 is
     ''' _bequest.
     ''' </summary>
+    ' the heirs involved in the calculation
+    ' -1 = Mahjub
+    ' 0 = not a heir, eg. brother while there's son present
+    ' >0 = number of heir present
     Private _arrayHeirs(29) As Integer
     Private _arrayShares(29) As Rational
+    ' to store Indonesian name of the heir, indexed by the string
     Private _htHeirsName As Hashtable = New Hashtable()
     Private _flagMaleDescendant As Boolean = False
     Private _flagFemaleDescendant As Boolean = False
     Private _flagFemaleAgnates As Boolean = False
     Private _flagGFatherBrother As Boolean = False
+    ' is rudd (giving back extra share to heir) allowed ?
     Private _isAllowRudd As Boolean = True
+    ' is rudd allowed to involve spouses ?
     Private _isAllowRuddToSpouses As Boolean = False
     Private _isMushtarika As Boolean = False
     Private _isExistsBequest As Boolean = False
+    ' amount of total bequest share in percent
     Private _bequestShare As Rational = New Rational(0, 1)
+    ' these global variables are used during calculation
+    ' _runningSum = sum of all of Rational composing all share fraction
+    ' _remain = sum of Rational composing 1 - _runningSum
     Private _runningSum As Rational = New Rational(0, 1)
     Private _remain As Rational = New Rational(1, 1)
+    ' flag to show share in Amount
     Private _isShareAmount As Boolean = False
+    ' flag to show share in %
     Private _isShowPercent As Boolean = True
     Private _ResultText As String = ""
     Private _strMarkedDalil As String = "#DN:"
@@ -91,28 +103,6 @@ Partial Public Class FormMain
     Public HTMLFileName As String = ""
     Public HeirsList As String = ""
 
-#Region "Variable Index"
-    ' B E Q U E S T
-
-    ' M A L E   D E S C E N D A N T S
-
-    ' F E M A L E   D E S C E N D A N T S
-
-    ' S P O U S E 
-
-    ' M A L E   A S C E N D A N T S
-
-    ' F E M A L E   A S C E N D A N T S
-
-    ' M A L E   C O L L A T E R A L S
-
-    ' F E M A L E   C O L L A T E R A L S
-
-    ' M A L E   F R E E D
-
-    ' M A L E   R E L A T I V E S
-    ' M O N E Y   T R E A S U R Y
-#End Region
 
 
 
@@ -120,18 +110,14 @@ Partial Public Class FormMain
     ''' Child forms are tracked in _currentChildForm. Activating the main form raises that child
     ''' again so it stays in front.
     ''' </summary>
-    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FormMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If Not (_currentChildForm Is Nothing) Then
             _currentChildForm.Activate()
             _currentChildForm.BringToFront()
         End If
     End Sub
 
-    Private Sub AcceptSub1(ByVal Formx As Form)
-        _currentChildForm = Formx
-    End Sub
-
-    Private Sub AcceptSub2(ByVal Formx As Form, ByVal ID As Integer, ByVal Value As String)
+    Private Sub AcceptTreeCount(ByVal Formx As Form, ByVal ID As Integer, ByVal Value As String)
         _currentChildForm = Formx
         ' Only the first row whose name matches is updated, because Exit Sub runs as soon as a
         ' match is found.
@@ -157,7 +143,7 @@ Partial Public Class FormMain
         Next
     End Sub
 
-    Private Sub AcceptSub3(ByVal HeirsName As String, ByVal Value As String)
+    Private Sub AcceptGridCount(ByVal HeirsName As String, ByVal Value As String)
         For Each i As Integer In _htHeirsName.Keys
             If HeirsName = _htHeirsName(i) Then
                 ' The count is capped at 100 before it reaches the control. CDbl throws on text
@@ -170,10 +156,10 @@ Partial Public Class FormMain
         Next
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CInputOutput.CreateTempFolder()
         CInputOutput.DeleteTempFiles()
 
@@ -187,7 +173,7 @@ Partial Public Class FormMain
         _UCBaganKeturunan.Dock = DockStyle.Fill
         _UCBaganKeturunan.AutoScroll = True
 
-        _UCInputJumlahAhliWaris = New UCInputJumlahAhliWaris(AddressOf AcceptSub3)
+        _UCInputJumlahAhliWaris = New UCInputJumlahAhliWaris(AddressOf AcceptGridCount)
         _UCInputJumlahAhliWaris.Parent = cpInputJumlahHartaWaris
         _UCInputJumlahAhliWaris.Dock = DockStyle.Fill
         _UCInputJumlahAhliWaris.AutoScroll = True
@@ -225,9 +211,6 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Load_DalilTable()
-        _htDalilText = New Hashtable()
-        _htDalilTitle = New Hashtable()
-
         ' Each table below is keyed by DalilID. A text, a title and a file name for the same dalil
         ' share that key.
         _htDalilText = CCommand.ExecDataReaderHT(0, "SELECT DalilID,DalilTafsirText FROM " & _
@@ -249,16 +232,14 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub InitializeShareConstant()
-        Dim dt As New DataTable()
-        dt = CCommand.ExecDataAdapter(0, _
+        Dim dt As DataTable = CCommand.ExecDataAdapter(0, _
                 "SELECT HeirsID,InitValue FROM Heirs WHERE HeirsID >= 0 ORDER BY HeirsID ASC")
 
         ' Shares are stored by row position, not by HeirsID. This only lines up if HeirsID runs 0,
         ' 1, 2 and so on with no gaps. If there are more than 30 rows, the write past index 29
         ' throws IndexOutOfRangeException.
         For i As Integer = 0 To dt.Rows.Count - 1
-            Dim rt As CGeneral.Rational = New CGeneral.Rational(dt.Rows(i).Item(1).ToString())
-            _arrayShares(i) = rt
+            _arrayShares(i) = New CGeneral.Rational(dt.Rows(i).Item(1).ToString())
         Next
     End Sub
 
@@ -270,13 +251,11 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Fill_htHeirsName()
-        Dim str As String = "SELECT HeirsID,HeirsName FROM Heirs"
-        _htHeirsName = CCommand.ExecDataReaderHT(0, str)
+        _htHeirsName = CCommand.ExecDataReaderHT(0, "SELECT HeirsID,HeirsName FROM Heirs")
     End Sub
 
     Private Sub Fill_cbbCase()
-        Dim dt As DataTable = New DataTable()
-        dt = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM" & _
+        Dim dt As DataTable = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM" & _
                                         " [Case]")
         ' Row 0 with CaseID 0 is the user's own input. It has no stored case, so it sits above the
         ' cases read from the database.
@@ -290,9 +269,8 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Fill_cbbSubCase(ByVal CaseID As Integer)
-        Dim dt As DataTable = New DataTable()
         ' CaseID is an Integer, so only its digits are joined into the query text.
-        dt = CCommand.ExecDataAdapter(0, "SELECT SubCaseID,SubCaseName FROM SubCase WHERE " & _
+        Dim dt As DataTable = CCommand.ExecDataAdapter(0, "SELECT SubCaseID,SubCaseName FROM SubCase WHERE " & _
                                          "CaseID=" & CaseID)
         cbbSubCase.DataSource = dt
         cbbSubCase.ValueMember = "SubCaseID"
@@ -309,8 +287,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Generate_rbMazhab()
-        Dim dt As DataTable = New DataTable()
-        dt = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
+        Dim dt As DataTable = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
         ' ValueMember and DisplayMember are set before DataSource, so binding uses them at once.
         ' SelectedIndex is set only when there is at least one row, because 0 is out of range on
         ' an empty list.

@@ -3,14 +3,6 @@ Imports System.Text
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    'ahli waris
-
-    'radd
-
-    'bequest
-
-    'ahli waris
-
     Private Sub CollectingInput()
         If rbWasiatWaris1.Checked Then
             ' The fraction is built as the text "numerator/denominator" and parsed back into a
@@ -108,8 +100,8 @@ Partial Public Class FormMain
         GetHeirRange()
     End Sub
 
-    Private Function SValidateInput() As Boolean
-        SValidateInput = False
+    Private Function ValidateInput() As Boolean
+        ValidateInput = False
 
         ' The blank and "0" checks come first so that only a real figure is compared against zero.
         If RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) <> "" AndAlso RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) <> "0" AndAlso RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) < 0 Then
@@ -158,16 +150,14 @@ Partial Public Class FormMain
         ' the call does nothing.
         If _arrayHeirs(HeirsIndex) > 0 OrElse HeirsIndex = _treasury OrElse HeirsIndex = _bequest Then
             ResultAddRow(EResultType.Process, _htHeirsName.Item(HeirsIndex) & " mendapatkan bagian : " & Rational.ToStrings(RationalValue), "")
-            Dim RationalValueObj As New Rational(RationalValue)
-            _arrayShares(HeirsIndex) = RationalValueObj
+            _arrayShares(HeirsIndex) = New Rational(RationalValue)
         End If
     End Sub
 
     Private Function GetShares(ByVal HeirsIndex As Integer) As Rational
         If _arrayHeirs(HeirsIndex) > 0 OrElse HeirsIndex = _treasury OrElse HeirsIndex = _bequest Then
             ResultAddRow(EResultType.Process, _htHeirsName.Item(HeirsIndex) & " memiliki bagian : " & Rational.ToStrings(_arrayShares(HeirsIndex)), "")
-            Dim RationalValueObj As New Rational(_arrayShares(HeirsIndex))
-            Return RationalValueObj
+            Return New Rational(_arrayShares(HeirsIndex))
         End If
         Return _none
     End Function
@@ -313,16 +303,16 @@ Partial Public Class FormMain
             End If
         Next
 
-        Dim aaa As String = heirList.ToString
-        ResultAddRow(EResultType.Process, "..... Mengambil Daftar Ahli Waris : " & vbCrLf & aaa, "")
-        If aaa = "" Then
+        Dim heirListText As String = heirList.ToString
+        ResultAddRow(EResultType.Process, "..... Mengambil Daftar Ahli Waris : " & vbCrLf & heirListText, "")
+        If heirListText = "" Then
             ResultAddRow(EResultType.Main, "> Tidak ada Ahli Waris" & vbCrLf, "")
         Else
             ' Drops the trailing ", " + vbCrLf (4 characters) left after the last entry.
-            aaa = aaa.Remove(aaa.Length - 4)
+            heirListText = heirListText.Remove(heirListText.Length - 4)
         End If
 
-        Return aaa
+        Return heirListText
     End Function
 
     Private Sub GetHeirRange()

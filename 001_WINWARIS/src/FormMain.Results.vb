@@ -362,11 +362,11 @@ Partial Public Class FormMain
             ' row is the image height plus 20 px.
             Dim fn As String = CInputOutput.TempPath & "Images\" & strImage
             If strDalilAll <> "" AndAlso IO.File.Exists(fn) Then
-                Dim strHeight As Integer
+                Dim imageHeight As Integer
                 Using img As Drawing.Image = Drawing.Image.FromFile(fn)
-                    strHeight = img.Height
+                    imageHeight = img.Height
                 End Using
-                sb.Append("<tr><td style='font-style: italic; text-align: justify; height: " & CType(strHeight + 20, String) & "px'>" & strDalilAll & "</td></tr>")
+                sb.Append("<tr><td style='font-style: italic; text-align: justify; height: " & CType(imageHeight + 20, String) & "px'>" & strDalilAll & "</td></tr>")
             Else
                 If strDalilKey <> "" Then
                     sb.Append("<tr><td style='font-style: italic; text-align: justify;'>" & strDalilAll & "</td></tr>")

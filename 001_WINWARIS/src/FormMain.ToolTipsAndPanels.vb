@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports Microsoft.Office.Interop
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 

@@ -4,7 +4,6 @@ Option Strict On
 
 Imports System
 Imports System.Data
-Imports System.Data.SqlClient
 Imports Microsoft.VisualBasic
 Imports System.Windows.Forms
 Imports System.ComponentModel
@@ -13,7 +12,6 @@ Imports System.Drawing
 Imports System.Text
 Imports System.Collections
 
-Imports CGeneral
 #End Region
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -71,22 +69,19 @@ Partial Public Class FormMain
 
     Private _currentChildForm As Form
 
+    ' to store mazhab used for calculation
     Private _strMazhab As String
+    ' first and last heirs type for this calculation, it's used to make calculation faster
     Private _firstHeirsIndex As Integer
     Private _lastHeirsIndex As Integer
-    ''' <summary>
-    ''' Decimal fields start at 0, so an amount that is never computed shows as zero rather than
-    ''' failing.
-    ''' </summary>
+    ' compute exact share value of bequest
     Private _bequestShareAmount As Decimal
+    ' share Amount Netto
     Private _shareAmountNetto As Decimal
 
+    ' Array Index of Fara'id Heirs, used for calculation code
     ' Variable queue ahli waris
     Private _bequest, _son, _daughter As Integer
-    ''' <summary>
-    ''' Each line shares one Integer type across its names, and every one of these fields starts at
-    ''' 0 until assigned.
-    ''' </summary>
     Private _gson, _gdaughter, _husband, _wife As Integer
     Private _father, _mother, _gfatherF, _gfatherM As Integer
     Private _gmotherF, _gmotherM, _brother, _sister As Integer
@@ -100,21 +95,14 @@ Partial Public Class FormMain
     Private _youngerGSon As Integer
 
     Private FormResult As FormResult
-    ''' <summary>
-    ''' HeirsList and heirList are different fields; VB ignores case, so names that differed only in
-    ''' case would clash.
-    ''' </summary>
     Private heirList As StringBuilder
-    ''' <summary>
-    ''' ArrayList elements are Object, so under Option Strict On they must be cast back before use.
-    ''' </summary>
     Private HeirsListAL As ArrayList
+    ' heirs who get a share, for printing to microsoft excel
     Private ShareHeirsAL As ArrayList
+    ' heirs who get Ashobah
     Private AshobahList As Hashtable
 
-    ''' <summary>
-    ''' Both names are Rational, because the type applies to the whole declaration list.
-    ''' </summary>
+    ' totals of Furudh and Ashobah shares
     Private AmountFurudh, AmountAshobah As Rational
 
 End Class

@@ -3,7 +3,6 @@ Imports System.IO.File
 Imports System.IO
 Imports System.Data
 Imports System.Data.OleDb
-Imports System.Data.SqlClient
 
 Public Class CCommand
 
@@ -44,7 +43,6 @@ Public Class CCommand
 
         Dim oResult As Object
         Dim nRowAffected As Integer
-        Dim sMessage As String
         Dim sReturn As String = Nothing
 
         oConnection = New OleDbConnection(CConnection._ConnectionString(ConnectionIndex))

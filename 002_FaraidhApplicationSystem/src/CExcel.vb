@@ -1,5 +1,4 @@
 Imports System.Data
-Imports System.Data.OleDb
 Imports System.IO.File
 Imports System.IO
 
@@ -29,7 +28,6 @@ Public Class CExcel
         Dim nRows As Integer
         ' Layout is title on row 3, column names on row 5 (nRowStart - 1) and data from row 6.
         Dim nRowStart As Integer = 6
-        Dim nRange As Integer
         Dim data(0) As Object
         Dim oRow As DataRow
         Try

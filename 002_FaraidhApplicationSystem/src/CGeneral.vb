@@ -1,10 +1,8 @@
 Option Explicit On
 Option Infer Off
-Imports System.Data.SqlClient
 Imports System.Data.DataSet
 Imports System.Data.DataTable
 Imports System.Data
-Imports System.Data.OleDb
 Imports System.Runtime.InteropServices.Marshal
 
 ''' <summary>
@@ -22,7 +20,6 @@ Public Class CGeneral
     Public Shared Function FormatNoPrefix(ByVal number As String) As String
 
         Dim dec As String
-        Dim num As String
         Dim numDec As String
         Dim count As Long
         Dim temp As String

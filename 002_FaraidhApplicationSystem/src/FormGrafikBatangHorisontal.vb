@@ -1,5 +1,4 @@
 Imports System.Data
-Imports System.Data.OleDb
 
 Public Class FormGrafikBatangHorisontal
     Dim Judul As String = Nothing

@@ -3,23 +3,6 @@ Imports Faraidh_Application_System.CGeneral
 Partial Public Class FormMain
     Inherits Form
 
-#Region " Variables & their properties "
-
-#End Region
-
-#Region " Heirs Index - By Priority of Heirship "
-
-    'Beneficier
-    'First layer
-
-    'Second layer
-
-    'Third layer
-
-    'Last layer
-
-#End Region
-
 #Region " Logistic (Business logic) Section "
 
     ''' <summary>

@@ -4,15 +4,6 @@ Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
 #Region "Faraidh Share Calculator"
-#Region "Variables"
-
-    ' // Key: HeirsIndex, Value: HeirsName
-#End Region
-
-#Region "Members"
-    ' Status Ahli Waris
-#End Region
-
 #Region "Procedures"
 #Region "Calculation"
     ' //-------- Calculate Share of All Gender Heirs

@@ -2,18 +2,6 @@ Imports System.IO
 Partial Public Class FormMain
     Inherits Form
 
-
-#Region "Menampilkan Form Child didalam MDI"
-
-
-
-#End Region
-
-
-#Region "Variable Class"
-
-#End Region
-
 #Region "OtherSetting Load"
     ''' <summary>
     ''' Reads the school and the two Ar-Rad flags stored for one sub-case. SubCaseID is an Integer,
@@ -166,7 +154,7 @@ Partial Public Class FormMain
 
 
         ' The input is checked first, so a failed check leaves the earlier results untouched.
-        If SValidateInput() = False Then Return
+        If ValidateInput() = False Then Return
 
         ' The tables are emptied before Process, so only this run's rows remain.
         _dtResultText.Rows.Clear()
@@ -177,7 +165,7 @@ Partial Public Class FormMain
 #Region "Reinilize Variable"
 
         'Reinilialisasi Variable
-        ReinializeVariable()
+        ReinitializeVariable()
 
 #End Region
 
@@ -202,7 +190,7 @@ Partial Public Class FormMain
                                        ByVal e As LinkLabelLinkClickedEventArgs) Handles LLProcess1.LinkClicked
 
 
-        If SValidateInput() = False Then Return
+        If ValidateInput() = False Then Return
 
 
         pnResultGrafik.Controls.Clear()
@@ -222,7 +210,7 @@ Partial Public Class FormMain
 #Region "Reinilize Variable"
 
             'Reinilialisasi Variable
-            ReinializeVariable()
+            ReinitializeVariable()
 
 #End Region
 
@@ -248,7 +236,7 @@ Partial Public Class FormMain
 
         ' The input is validated once, using the values on screen at the time of the click, before
         ' the loop changes the selection.
-        If SValidateInput() = False Then Return
+        If ValidateInput() = False Then Return
 
         pnResultGrafik.Controls.Clear()
 
@@ -271,7 +259,7 @@ Partial Public Class FormMain
 #Region "Reinilize Variable"
 
             'Reinilialisasi Variable
-            ReinializeVariable()
+            ReinitializeVariable()
 
 #End Region
 
@@ -294,7 +282,7 @@ Partial Public Class FormMain
 
     Private Sub LLProcess3_LinkClicked(ByVal sender As Object, _
                                        ByVal e As LinkLabelLinkClickedEventArgs) Handles LLProcess3.LinkClicked
-        If SValidateInput() = False Then Return
+        If ValidateInput() = False Then Return
 
         pnResultGrafik.Controls.Clear()
 
@@ -316,7 +304,7 @@ Partial Public Class FormMain
 #Region "Reinilize Variable"
 
                 'Reinilialisasi Variable
-                ReinializeVariable()
+                ReinitializeVariable()
 
 #End Region
 
@@ -445,8 +433,8 @@ Partial Public Class FormMain
     Private Sub tsbMasterUjiKasus_Click(ByVal sender As Object, _
                                         ByVal e As EventArgs) Handles tsbMasterUjiKasus.Click
 
-        ' AcceptSub1 is handed to the child form as a callback.
-        Dim child As New FormMasterUjiKasus(Me, AddressOf Me.AcceptSub1)
+        ' SetCurrentChildForm is handed to the child form as a callback.
+        Dim child As New FormMasterUjiKasus(Me, AddressOf Me.SetCurrentChildForm)
         child.Show()
         _currentChildForm = child
     End Sub

@@ -1,10 +1,6 @@
 Partial Public Class FormMain
     Inherits Form
 
-    'Form Main: Part 7
-    'Calculate Heritage Part 1
-    'CalculateShare function
-
     Private Function CalculateShare(ByVal h As Integer) As Boolean
 
         ' Works out the share of heir index h, writes it with SetShares and logs each step in the
@@ -19,7 +15,7 @@ Partial Public Class FormMain
         Dim share As CGeneral.Rational
         Dim numSiblingPool As Integer
         Dim siblingPoolHusband As CGeneral.Rational
-        Dim i As Integer, j As Integer, k As Integer, l As Integer, m As Integer, n As Integer, o As Integer
+        Dim i As Integer, j As Integer, k As Integer, l As Integer, m As Integer, n As Integer
 
 
         '   Init

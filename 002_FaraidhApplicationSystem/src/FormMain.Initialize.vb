@@ -1,13 +1,5 @@
-#Region " Class Imports "
-Imports System.IO
-Imports Microsoft.Office.Interop
-#End Region
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
-
-#Region " Varian yang diperlukan oleh Windows Form Designer "
-#End Region
 
 #Region " Class Variables & Constructor "
     'variables
@@ -22,7 +14,7 @@ Partial Public Class FormMain
             _toShare As New CGeneral.Rational(-1, 1)
     Private _isFormAlreadyLoad As Boolean = False
     'Delegate
-    Private _UCBaganKeturunan As New UCBaganKeturunan(AddressOf AcceptSub2)
+    Private _UCBaganKeturunan As New UCBaganKeturunan(AddressOf AcceptTreeCount)
     'Datatable result
     Private _dtResultText As New DataTable
     Private _dtResultTabel As New DataTable
@@ -93,7 +85,7 @@ Partial Public Class FormMain
 
 #Region " Event GUI (Form) "
     'EVENT FORM
-    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FormMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Whenever the main form is activated, the last child form handed over is raised above it,
         ' so it is not hidden behind the main window.
         If Not _currentChildForm Is Nothing Then
@@ -104,15 +96,11 @@ Partial Public Class FormMain
 #End Region
 
 #Region " Subs "
-    Private Sub AcceptSub1(ByVal Formx As Form)
-        _currentChildForm = Formx
-    End Sub
-
     ''' <summary>
     ''' Copies a count entered in the descendant chart into the matching row of the heir-count
     ''' table, and records the chart's form as the current child form.
     ''' </summary>
-    Private Sub AcceptSub2(ByVal Formx As Form, ByVal ID As Integer, ByVal Value As String)
+    Private Sub AcceptTreeCount(ByVal Formx As Form, ByVal ID As Integer, ByVal Value As String)
         'Terima class pasang waris
         _currentChildForm = Formx
         'Update datatable inputjumlahahliwaris
@@ -136,7 +124,7 @@ Partial Public Class FormMain
         Next
     End Sub
 
-    Private Sub AcceptSub3(ByVal HeirsName As String, ByVal Value As String)
+    Private Sub AcceptGridCount(ByVal HeirsName As String, ByVal Value As String)
         'Update jumlah nud-pasang waris
         Dim Key As Integer
         ' Heirs are matched by display name, so names in _htHeirsName must be unique for the right

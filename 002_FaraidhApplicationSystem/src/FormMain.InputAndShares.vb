@@ -1,16 +1,12 @@
-Imports Microsoft.Office.Interop
-
-Imports System.Math
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, _
+    Private Sub FormMain_FormClosing(ByVal sender As Object, _
                               ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         CCommand.CompactDatabase(False)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         label0.Text = ""
         lbJumlahHartaWarisBersih.Text = ""
 
@@ -18,7 +14,7 @@ Partial Public Class FormMain
         _UCBaganKeturunan.Dock = DockStyle.Fill
         _UCBaganKeturunan.AutoScroll = True
 
-        _UCInputJumlahAhliWaris = New UCInputJumlahAhliWaris(New UCInputJumlahAhliWaris.AcceptSub(AddressOf AcceptSub3))
+        _UCInputJumlahAhliWaris = New UCInputJumlahAhliWaris(New UCInputJumlahAhliWaris.AcceptSub(AddressOf AcceptGridCount))
         _UCInputJumlahAhliWaris.Parent = cpInputJumlahHartaWaris
         _UCInputJumlahAhliWaris.Dock = DockStyle.Fill
         _UCInputJumlahAhliWaris.AutoScroll = True
@@ -48,8 +44,6 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Load_DalilTable()
-        _htDalilText = New Hashtable
-        _htDalilTitle = New Hashtable
         _htDalilText = CCommand.ExecDataReaderHT(0, "SELECT DalilID,DalilTafsirText FROM Dalil")
         _htDalilTitle = CCommand.ExecDataReaderHT(0, "SELECT DalilID,DalilTitle FROM Dalil")
     End Sub
@@ -61,14 +55,11 @@ Partial Public Class FormMain
 
     'PENCARIAN SAHAM WARIS
     Private Sub InitializeShareConstant()
-        Dim dtShareConstant As New DataTable
-        dtShareConstant = CCommand.ExecDataAdapter(0, "SELECT HeirsID,InitValue FROM Heirs WHERE HeirsID >= 0 ORDER BY HeirsID ASC")
-        Dim tmpShare As CGeneral.Rational
+        Dim dtShareConstant As DataTable = CCommand.ExecDataAdapter(0, "SELECT HeirsID,InitValue FROM Heirs WHERE HeirsID >= 0 ORDER BY HeirsID ASC")
         ' Row n fills slot n, not slot HeirsID. This lines up with heir indices only while HeirsID
         ' runs from 0 upward with no gaps.
         For n = 0 To dtShareConstant.Rows.Count - 1
-            tmpShare = New CGeneral.Rational(dtShareConstant.Rows(n).Item(1).ToString)
-            _arrayShares(n) = tmpShare
+            _arrayShares(n) = New CGeneral.Rational(dtShareConstant.Rows(n).Item(1).ToString)
         Next
     End Sub
 
@@ -80,14 +71,11 @@ Partial Public Class FormMain
 
     'PENCARIAN Hastable HeirsID and HeirsName
     Private Sub Fill_htHeirsName()
-        Dim sQuery As String
-        sQuery = "SELECT HeirsID,HeirsName FROM Heirs"
-        _htHeirsName = CCommand.ExecDataReaderHT(0, sQuery)
+        _htHeirsName = CCommand.ExecDataReaderHT(0, "SELECT HeirsID,HeirsName FROM Heirs")
     End Sub
 
     Private Sub Fill_cbbCase()
-        Dim dtCase As New DataTable
-        dtCase = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM [Case]")
+        Dim dtCase As DataTable = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM [Case]")
         Dim rowCase As DataRow = dtCase.NewRow
         rowCase.Item(0) = 0
         rowCase.Item(1) = "Uji Kasus Sendiri"
@@ -100,8 +88,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Fill_cbbSubCase(ByVal CaseID As Integer)
-        Dim dtCase As New DataTable
-        dtCase = CCommand.ExecDataAdapter(0, "SELECT SubCaseID,SubCaseName FROM SubCase WHERE CaseID=" & CaseID)
+        Dim dtCase As DataTable = CCommand.ExecDataAdapter(0, "SELECT SubCaseID,SubCaseName FROM SubCase WHERE CaseID=" & CaseID)
         cbbSubCase.DataSource = dtCase
         cbbSubCase.ValueMember = "SubCaseID"
         cbbSubCase.DisplayMember = "SubCaseName"
@@ -117,8 +104,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub Generate_rbMazhab()
-        Dim dtMazhab As New DataTable
-        dtMazhab = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
+        Dim dtMazhab As DataTable = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
         cbbMazhab.ValueMember = "MazhabID"
         cbbMazhab.DisplayMember = "MazhabName"
         cbbMazhab.DataSource = dtMazhab
@@ -279,9 +265,9 @@ Partial Public Class FormMain
         GetHeirRange()
     End Sub
 
-    Private Function SValidateInput() As Boolean
+    Private Function ValidateInput() As Boolean
 
-        SValidateInput = False
+        ValidateInput = False
 
         ' AndAlso stops at "" or "0", so the numeric comparison with zero only runs on a
         ' non-empty, non-zero value. Only a negative net estate is rejected here.
@@ -344,9 +330,7 @@ Partial Public Class FormMain
         ' A new Rational is built from the value instead of keeping the object that was passed in.
         If _arrayHeirs(HeirsIndex) > 0 OrElse HeirsIndex = _treasury OrElse HeirsIndex = _bequest Then
             ResultAddRow(EResultType.Process, _htHeirsName(HeirsIndex) & " mendapatkan bagian : " & CGeneral.Rational.ToStrings(RationalValue), "")
-            Dim tmpRationalRules As CGeneral.Rational
-            tmpRationalRules = New CGeneral.Rational(RationalValue)
-            _arrayShares(HeirsIndex) = tmpRationalRules
+            _arrayShares(HeirsIndex) = New CGeneral.Rational(RationalValue)
         End If
     End Sub
 
@@ -354,9 +338,7 @@ Partial Public Class FormMain
         ' The caller gets a new Rational, not the stored object. Absent heirs get _none.
         If _arrayHeirs(HeirsIndex) > 0 OrElse HeirsIndex = _treasury OrElse HeirsIndex = _bequest Then
             ResultAddRow(EResultType.Process, _htHeirsName(HeirsIndex) & " memiliki bagian : " & CGeneral.Rational.ToStrings(_arrayShares(HeirsIndex)), "")
-            Dim tmpRationalShares As CGeneral.Rational
-            tmpRationalShares = New CGeneral.Rational(_arrayShares(HeirsIndex))
-            Return tmpRationalShares
+            Return New CGeneral.Rational(_arrayShares(HeirsIndex))
         Else
             Return _none
         End If

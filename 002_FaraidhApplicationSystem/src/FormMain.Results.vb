@@ -1,10 +1,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    ' KEY = Mapping FIGURE / VERSE  | VALUE = ISI DALIL
-
-
-
     ''' <summary>
     ''' Runs the calculation, then builds the text, table and chart results and switches to the
     ''' results tab.
@@ -263,7 +259,6 @@ Partial Public Class FormMain
         Dim intIdxHeirs As Integer
         Dim strBagianAwalWarisNetto As String = ""
         Dim strBagianAkhirWarisNetto As String = ""
-        Dim shareAwal As CGeneral.Rational
         Dim shareAkhir As CGeneral.Rational
 
         Dim strPercentAwal As String = ""
@@ -524,7 +519,7 @@ Partial Public Class FormMain
 
         'Tampilkan Result Grafik
         'membuat class UC_PilihanGrafik
-        UCGraph = New UC_PilihanGrafik(Me, New UC_PilihanGrafik.AcceptedSub(AddressOf AcceptSub1))
+        UCGraph = New UC_PilihanGrafik(Me, New UC_PilihanGrafik.AcceptedSub(AddressOf SetCurrentChildForm))
 
         ' method DATAKIRIMAN digunakan untuk
         ' memberikan nilai yang harus dikirim pada class UC_PilihanGrafik
@@ -540,9 +535,7 @@ Partial Public Class FormMain
     ''' Resets calculation state before a new run: nothing allocated, the whole estate remaining,
     ''' and all heir flags cleared.
     ''' </summary>
-    Private Sub ReinializeVariable()
-        Me._runningSum = Nothing
-        Me._remain = Nothing
+    Private Sub ReinitializeVariable()
         ' _none and _whole are the starting values of the running sum and the remainder.
         Me._runningSum = Me._none
         Me._remain = Me._whole
@@ -642,7 +635,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UjiKasusToolStripMenuItem.Click
-        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub1))
+        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf SetCurrentChildForm))
         objFormMasterUjiKasus.Show()
         Me._currentChildForm = objFormMasterUjiKasus
     End Sub
@@ -667,7 +660,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub UjiKasusToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf AcceptSub1))
+        Dim objFormMasterUjiKasus As FormMasterUjiKasus = New FormMasterUjiKasus(Me, New FormMasterUjiKasus.AcceptSub(AddressOf SetCurrentChildForm))
         objFormMasterUjiKasus.Show()
 
         Me._currentChildForm = objFormMasterUjiKasus
@@ -681,7 +674,7 @@ Partial Public Class FormMain
     ''' This mirrors the checkbox into _isAllowRudd. Process reads cbRudd itself for the setting
     ''' text.
     ''' </summary>
-    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRudd.CheckedChanged
+    Private Sub cbRudd_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRudd.CheckedChanged
         If Me.cbRudd.Checked = True Then
             Me._isAllowRudd = True
         Else
@@ -690,7 +683,7 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub cb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRuddToSpouse.CheckedChanged
+    Private Sub cbRuddToSpouse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbRuddToSpouse.CheckedChanged
         If Me.cbRuddToSpouse.Checked = True Then
             Me._isAllowRuddToSpouses = True
         Else

@@ -1,18 +1,3 @@
-Imports Microsoft.Office.Interop
-
-Imports Faraidh_Application_System.CConstant.general
-Imports Faraidh_Application_System.CConstant.gendername
-Imports Faraidh_Application_System.CConstant.heirsname
-Imports Faraidh_Application_System.CConstant.input
-Imports Faraidh_Application_System.CConstant.db
-Imports Faraidh_Application_System.CConstant.arraysize
-Imports Faraidh_Application_System.CConstant.sharetype
-Imports Faraidh_Application_System.CConstant.dalilnotation
-Imports Faraidh_Application_System.CConstant.madzhabname
-
-Imports System.Math
-
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form

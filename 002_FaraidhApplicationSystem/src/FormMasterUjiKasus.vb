@@ -246,11 +246,9 @@ Public Class FormMasterUjiKasus
 
     Private Sub Fill_cbbMazhab()
 
-        Dim Val As New DataTable
+        Dim dtx As DataTable = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
 
-        Val = CCommand.ExecDataAdapter(0, "SELECT MazhabID,MazhabName FROM Mazhab")
-
-        cbbMazhab.DataSource = Val
+        cbbMazhab.DataSource = dtx
         cbbMazhab.ValueMember = "MazhabID"
         cbbMazhab.DisplayMember = "MazhabName"
 
@@ -261,9 +259,7 @@ Public Class FormMasterUjiKasus
     End Sub
 
     Private Sub FILL_lbCase()
-        Dim dtx As DataTable = New DataTable
-
-        dtx = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM [Case]")
+        Dim dtx As DataTable = CCommand.ExecDataAdapter(0, "SELECT CaseID,CaseName FROM [Case]")
 
         lbCase.DataSource = dtx
         lbCase.ValueMember = "CaseID"
@@ -282,11 +278,7 @@ Public Class FormMasterUjiKasus
     End Sub
 
     Private Sub FILL_cbbSubCase(ByVal CaseID As Integer)
-        Dim dtx As New DataTable
-        Dim Sql As String
-        Sql = "SELECT SubCaseID,SubCaseName FROM SubCase WHERE CaseID=" & CaseID
-
-        dtx = CCommand.ExecDataAdapter(0, Sql)
+        Dim dtx As DataTable = CCommand.ExecDataAdapter(0, "SELECT SubCaseID,SubCaseName FROM SubCase WHERE CaseID=" & CaseID)
 
         cbbSubCase.DataSource = dtx
         cbbSubCase.ValueMember = "SubCaseID"

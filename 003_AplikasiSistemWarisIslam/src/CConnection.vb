@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 ''' <summary>
 ''' Settings are parallel lists read at the same index, so each list must hold an entry for every
 ''' index a caller uses.
@@ -9,7 +8,6 @@ Public Class CConnection
     Private Shared vDatabase As ArrayList = Nothing
     Private Shared vUser As ArrayList = Nothing
     Private Shared vPassword As ArrayList = Nothing
-    Private Shared vConnectionString As String = Nothing
 
     Enum EServerType
         MsAccess = 0

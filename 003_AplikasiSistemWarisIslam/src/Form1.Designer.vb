@@ -36,10 +36,10 @@ Partial Class Form1
         Me.lbPewaris = New System.Windows.Forms.Label()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.nudCucuPerempuanDariAnakLakiLaki = New System.Windows.Forms.NumericUpDown()
-        Me.nudCucuLakiLakinudAnakLakiLaki = New System.Windows.Forms.NumericUpDown()
+        Me.nudCucuLakiLakiDariAnakLakiLaki = New System.Windows.Forms.NumericUpDown()
         Me.lbCucuPerempuanDariAnakLakiLaki = New System.Windows.Forms.Label()
         Me.lbCucuLakiLakiDariAnakLakiLaki = New System.Windows.Forms.Label()
-        Me.rbSuamiAtauIstri = New System.Windows.Forms.NumericUpDown()
+        Me.nudSuamiAtauIstri = New System.Windows.Forms.NumericUpDown()
         Me.rbSuami = New System.Windows.Forms.RadioButton()
         Me.rbIstri = New System.Windows.Forms.RadioButton()
         Me.gbSuamiAtauIstri = New System.Windows.Forms.GroupBox()
@@ -53,7 +53,7 @@ Partial Class Form1
         Me.lbNenekDariAyah = New System.Windows.Forms.Label()
         Me.nudNenekDariIbu = New System.Windows.Forms.NumericUpDown()
         Me.lbNenekDariIbu = New System.Windows.Forms.Label()
-        Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown()
+        Me.nudKakekDariIbu = New System.Windows.Forms.NumericUpDown()
         Me.lbKakekDariIbu = New System.Windows.Forms.Label()
         Me.nudSaudaraPerempuanSeayahSeibu = New System.Windows.Forms.NumericUpDown()
         Me.nudSaudaraLakiLakiSeayahSeibu = New System.Windows.Forms.NumericUpDown()
@@ -61,7 +61,7 @@ Partial Class Form1
         Me.lbSaudaraLakiLakiSeayahSeibu = New System.Windows.Forms.Label()
         Me.nudSaudaraPerempuanSeayah = New System.Windows.Forms.NumericUpDown()
         Me.nudSaudaraLakiLakiSeayah = New System.Windows.Forms.NumericUpDown()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbSaudaraPerempuanSeayah = New System.Windows.Forms.Label()
         Me.lbSaudaraLakiLakiSeayah = New System.Windows.Forms.Label()
         Me.nudSaudaraLakiLakiAtauPerempuanSeibu = New System.Windows.Forms.NumericUpDown()
         Me.lbSaudaraLakiLakiAtauPerempuanSeibu = New System.Windows.Forms.Label()
@@ -70,13 +70,13 @@ Partial Class Form1
         Me.nudAnakLakiLakiDariSaudaraLakiLakiSeayah = New System.Windows.Forms.NumericUpDown()
         Me.lbAnakLakiLakiDariSaudaraLakiLakiSeayah = New System.Windows.Forms.Label()
         Me.nudSaudaraLakiLakiAyahYangSeayahSeibu = New System.Windows.Forms.NumericUpDown()
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu = New System.Windows.Forms.Label()
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu = New System.Windows.Forms.Label()
         Me.nudSaudaraLakiLakiAyahYangSeayah = New System.Windows.Forms.NumericUpDown()
         Me.lbSaudaraLakiLakiAyahYangSeayah = New System.Windows.Forms.Label()
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu = New System.Windows.Forms.NumericUpDown()
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu = New System.Windows.Forms.Label()
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu = New System.Windows.Forms.Label()
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah = New System.Windows.Forms.NumericUpDown()
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah = New System.Windows.Forms.Label()
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah = New System.Windows.Forms.Label()
         Me.nudMutiqMutiqah = New System.Windows.Forms.NumericUpDown()
         Me.lbMutiqMutiqah = New System.Windows.Forms.Label()
         Me.nudKerabatIbuYangLain = New System.Windows.Forms.NumericUpDown()
@@ -88,15 +88,15 @@ Partial Class Form1
         CType(Me.nudAnakPerempuan, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudAnakLakiLaki, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudCucuPerempuanDariAnakLakiLaki, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.nudCucuLakiLakinudAnakLakiLaki, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.rbSuamiAtauIstri, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudCucuLakiLakiDariAnakLakiLaki, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudSuamiAtauIstri, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gbSuamiAtauIstri.SuspendLayout()
         CType(Me.nudIbu, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudAyah, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudKakekDariAyah, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudNenekDariAyah, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudNenekDariIbu, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudKakekDariIbu, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudSaudaraPerempuanSeayahSeibu, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudSaudaraLakiLakiSeayahSeibu, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudSaudaraPerempuanSeayah, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -188,13 +188,13 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudMutiqMutiqah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbMutiqMutiqah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraLakiLakiAyahYangSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiAyahYangSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraLakiLakiAyahYangSeayahSeibu)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiAyahSeayahSeibu)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiAyahYangSeayahSeibu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudAnakLakiLakiDariSaudaraLakiLakiSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbAnakLakiLakiDariSaudaraLakiLakiSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudAnakLakiLakiDariSaudaraLakiLakiSeayahSeibu)
@@ -203,7 +203,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiAtauPerempuanSeibu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraPerempuanSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraLakiLakiSeayah)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.Label1)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraPerempuanSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiSeayah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraPerempuanSeayahSeibu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudSaudaraLakiLakiSeayahSeibu)
@@ -211,7 +211,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbSaudaraLakiLakiSeayahSeibu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudNenekDariIbu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbNenekDariIbu)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.NumericUpDown2)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.nudKakekDariIbu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbKakekDariIbu)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudNenekDariAyah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbNenekDariAyah)
@@ -223,7 +223,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbAyah)
         Me.SplitContainer1.Panel2.Controls.Add(Me.gbSuamiAtauIstri)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudCucuPerempuanDariAnakLakiLaki)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.nudCucuLakiLakinudAnakLakiLaki)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.nudCucuLakiLakiDariAnakLakiLaki)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbCucuPerempuanDariAnakLakiLaki)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbCucuLakiLakiDariAnakLakiLaki)
         Me.SplitContainer1.Panel2.Controls.Add(Me.nudAnakPerempuan)
@@ -296,13 +296,13 @@ Partial Class Form1
         Me.nudCucuPerempuanDariAnakLakiLaki.TabIndex = 10
         Me.nudCucuPerempuanDariAnakLakiLaki.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'nudCucuLakiLakinudAnakLakiLaki
+        'nudCucuLakiLakiDariAnakLakiLaki
         '
-        Me.nudCucuLakiLakinudAnakLakiLaki.Location = New System.Drawing.Point(110, 319)
-        Me.nudCucuLakiLakinudAnakLakiLaki.Name = "nudCucuLakiLakinudAnakLakiLaki"
-        Me.nudCucuLakiLakinudAnakLakiLaki.Size = New System.Drawing.Size(53, 20)
-        Me.nudCucuLakiLakinudAnakLakiLaki.TabIndex = 9
-        Me.nudCucuLakiLakinudAnakLakiLaki.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.nudCucuLakiLakiDariAnakLakiLaki.Location = New System.Drawing.Point(110, 319)
+        Me.nudCucuLakiLakiDariAnakLakiLaki.Name = "nudCucuLakiLakiDariAnakLakiLaki"
+        Me.nudCucuLakiLakiDariAnakLakiLaki.Size = New System.Drawing.Size(53, 20)
+        Me.nudCucuLakiLakiDariAnakLakiLaki.TabIndex = 9
+        Me.nudCucuLakiLakiDariAnakLakiLaki.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbCucuPerempuanDariAnakLakiLaki
         '
@@ -322,13 +322,13 @@ Partial Class Form1
         Me.lbCucuLakiLakiDariAnakLakiLaki.TabIndex = 7
         Me.lbCucuLakiLakiDariAnakLakiLaki.Text = "Cucu laki-laki dari anak laki-laki"
         '
-        'rbSuamiAtauIstri
+        'nudSuamiAtauIstri
         '
-        Me.rbSuamiAtauIstri.Location = New System.Drawing.Point(113, 11)
-        Me.rbSuamiAtauIstri.Name = "rbSuamiAtauIstri"
-        Me.rbSuamiAtauIstri.Size = New System.Drawing.Size(53, 20)
-        Me.rbSuamiAtauIstri.TabIndex = 12
-        Me.rbSuamiAtauIstri.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.nudSuamiAtauIstri.Location = New System.Drawing.Point(113, 11)
+        Me.nudSuamiAtauIstri.Name = "nudSuamiAtauIstri"
+        Me.nudSuamiAtauIstri.Size = New System.Drawing.Size(53, 20)
+        Me.nudSuamiAtauIstri.TabIndex = 12
+        Me.nudSuamiAtauIstri.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'rbSuami
         '
@@ -356,7 +356,7 @@ Partial Class Form1
         '
         Me.gbSuamiAtauIstri.Controls.Add(Me.rbSuami)
         Me.gbSuamiAtauIstri.Controls.Add(Me.rbIstri)
-        Me.gbSuamiAtauIstri.Controls.Add(Me.rbSuamiAtauIstri)
+        Me.gbSuamiAtauIstri.Controls.Add(Me.nudSuamiAtauIstri)
         Me.gbSuamiAtauIstri.Location = New System.Drawing.Point(14, 188)
         Me.gbSuamiAtauIstri.Name = "gbSuamiAtauIstri"
         Me.gbSuamiAtauIstri.Size = New System.Drawing.Size(171, 36)
@@ -448,13 +448,13 @@ Partial Class Form1
         Me.lbNenekDariIbu.TabIndex = 26
         Me.lbNenekDariIbu.Text = "Nenek dari ibu"
         '
-        'NumericUpDown2
+        'nudKakekDariIbu
         '
-        Me.NumericUpDown2.Location = New System.Drawing.Point(381, 51)
-        Me.NumericUpDown2.Name = "NumericUpDown2"
-        Me.NumericUpDown2.Size = New System.Drawing.Size(53, 20)
-        Me.NumericUpDown2.TabIndex = 25
-        Me.NumericUpDown2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.nudKakekDariIbu.Location = New System.Drawing.Point(381, 51)
+        Me.nudKakekDariIbu.Name = "nudKakekDariIbu"
+        Me.nudKakekDariIbu.Size = New System.Drawing.Size(53, 20)
+        Me.nudKakekDariIbu.TabIndex = 25
+        Me.nudKakekDariIbu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lbKakekDariIbu
         '
@@ -515,14 +515,14 @@ Partial Class Form1
         Me.nudSaudaraLakiLakiSeayah.TabIndex = 34
         Me.nudSaudaraLakiLakiSeayah.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'Label1
+        'lbSaudaraPerempuanSeayah
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(606, 239)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(140, 13)
-        Me.Label1.TabIndex = 33
-        Me.Label1.Text = "Saudara perempuan seayah"
+        Me.lbSaudaraPerempuanSeayah.AutoSize = True
+        Me.lbSaudaraPerempuanSeayah.Location = New System.Drawing.Point(606, 239)
+        Me.lbSaudaraPerempuanSeayah.Name = "lbSaudaraPerempuanSeayah"
+        Me.lbSaudaraPerempuanSeayah.Size = New System.Drawing.Size(140, 13)
+        Me.lbSaudaraPerempuanSeayah.TabIndex = 33
+        Me.lbSaudaraPerempuanSeayah.Text = "Saudara perempuan seayah"
         '
         'lbSaudaraLakiLakiSeayah
         '
@@ -592,14 +592,14 @@ Partial Class Form1
         Me.nudSaudaraLakiLakiAyahYangSeayahSeibu.TabIndex = 43
         Me.nudSaudaraLakiLakiAyahYangSeayahSeibu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'lbSaudaraLakiLakiAyahSeayahSeibu
+        'lbSaudaraLakiLakiAyahYangSeayahSeibu
         '
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.AutoSize = True
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.Location = New System.Drawing.Point(440, 140)
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.Name = "lbSaudaraLakiLakiAyahSeayahSeibu"
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.Size = New System.Drawing.Size(208, 13)
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.TabIndex = 42
-        Me.lbSaudaraLakiLakiAyahSeayahSeibu.Text = "Saudara laki - laki ayah yang seayah seibu"
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.AutoSize = True
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.Location = New System.Drawing.Point(440, 140)
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.Name = "lbSaudaraLakiLakiAyahYangSeayahSeibu"
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.Size = New System.Drawing.Size(208, 13)
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.TabIndex = 42
+        Me.lbSaudaraLakiLakiAyahYangSeayahSeibu.Text = "Saudara laki - laki ayah yang seayah seibu"
         '
         'nudSaudaraLakiLakiAyahYangSeayah
         '
@@ -626,14 +626,14 @@ Partial Class Form1
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.TabIndex = 47
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu
+        'lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu
         '
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.AutoSize = True
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.Location = New System.Drawing.Point(285, 426)
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.Name = "lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu"
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.Size = New System.Drawing.Size(298, 13)
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.TabIndex = 46
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu.Text = "Anak laki - laki dari saudara laki - laki ayah yang seayah seibu"
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.AutoSize = True
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.Location = New System.Drawing.Point(285, 426)
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.Name = "lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu"
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.Size = New System.Drawing.Size(298, 13)
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.TabIndex = 46
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu.Text = "Anak laki - laki dari saudara laki - laki ayah yang seayah seibu"
         '
         'nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah
         '
@@ -643,14 +643,14 @@ Partial Class Form1
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.TabIndex = 49
         Me.nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah
+        'lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah
         '
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.AutoSize = True
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.Location = New System.Drawing.Point(718, 426)
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.Name = "lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah"
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.Size = New System.Drawing.Size(270, 13)
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.TabIndex = 48
-        Me.lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah.Text = "Anak laki - laki dari saudara laki - laki ayah yang seayah"
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.AutoSize = True
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.Location = New System.Drawing.Point(718, 426)
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.Name = "lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah"
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.Size = New System.Drawing.Size(270, 13)
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.TabIndex = 48
+        Me.lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah.Text = "Anak laki - laki dari saudara laki - laki ayah yang seayah"
         '
         'nudMutiqMutiqah
         '
@@ -708,8 +708,8 @@ Partial Class Form1
         CType(Me.nudAnakPerempuan, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudAnakLakiLaki, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudCucuPerempuanDariAnakLakiLaki, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.nudCucuLakiLakinudAnakLakiLaki, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.rbSuamiAtauIstri, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudCucuLakiLakiDariAnakLakiLaki, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudSuamiAtauIstri, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gbSuamiAtauIstri.ResumeLayout(False)
         Me.gbSuamiAtauIstri.PerformLayout()
         CType(Me.nudIbu, System.ComponentModel.ISupportInitialize).EndInit()
@@ -717,7 +717,7 @@ Partial Class Form1
         CType(Me.nudKakekDariAyah, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudNenekDariAyah, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudNenekDariIbu, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudKakekDariIbu, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudSaudaraPerempuanSeayahSeibu, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudSaudaraLakiLakiSeayahSeibu, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudSaudaraPerempuanSeayah, System.ComponentModel.ISupportInitialize).EndInit()
@@ -748,13 +748,13 @@ Partial Class Form1
     Friend WithEvents nudAnakPerempuan As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudAnakLakiLaki As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudCucuPerempuanDariAnakLakiLaki As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nudCucuLakiLakinudAnakLakiLaki As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudCucuLakiLakiDariAnakLakiLaki As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbCucuPerempuanDariAnakLakiLaki As System.Windows.Forms.Label
     Friend WithEvents lbCucuLakiLakiDariAnakLakiLaki As System.Windows.Forms.Label
     Friend WithEvents gbSuamiAtauIstri As System.Windows.Forms.GroupBox
     Friend WithEvents rbSuami As System.Windows.Forms.RadioButton
     Friend WithEvents rbIstri As System.Windows.Forms.RadioButton
-    Friend WithEvents rbSuamiAtauIstri As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudSuamiAtauIstri As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudIbu As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudAyah As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbIbu As System.Windows.Forms.Label
@@ -765,7 +765,7 @@ Partial Class Form1
     Friend WithEvents lbNenekDariAyah As System.Windows.Forms.Label
     Friend WithEvents nudNenekDariIbu As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbNenekDariIbu As System.Windows.Forms.Label
-    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudKakekDariIbu As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbKakekDariIbu As System.Windows.Forms.Label
     Friend WithEvents nudSaudaraPerempuanSeayahSeibu As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudSaudaraLakiLakiSeayahSeibu As System.Windows.Forms.NumericUpDown
@@ -773,7 +773,7 @@ Partial Class Form1
     Friend WithEvents lbSaudaraLakiLakiSeayahSeibu As System.Windows.Forms.Label
     Friend WithEvents nudSaudaraPerempuanSeayah As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudSaudaraLakiLakiSeayah As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbSaudaraPerempuanSeayah As System.Windows.Forms.Label
     Friend WithEvents lbSaudaraLakiLakiSeayah As System.Windows.Forms.Label
     Friend WithEvents nudSaudaraLakiLakiAtauPerempuanSeibu As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbSaudaraLakiLakiAtauPerempuanSeibu As System.Windows.Forms.Label
@@ -782,13 +782,13 @@ Partial Class Form1
     Friend WithEvents nudAnakLakiLakiDariSaudaraLakiLakiSeayah As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbAnakLakiLakiDariSaudaraLakiLakiSeayah As System.Windows.Forms.Label
     Friend WithEvents nudSaudaraLakiLakiAyahYangSeayahSeibu As System.Windows.Forms.NumericUpDown
-    Friend WithEvents lbSaudaraLakiLakiAyahSeayahSeibu As System.Windows.Forms.Label
+    Friend WithEvents lbSaudaraLakiLakiAyahYangSeayahSeibu As System.Windows.Forms.Label
     Friend WithEvents nudSaudaraLakiLakiAyahYangSeayah As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbSaudaraLakiLakiAyahYangSeayah As System.Windows.Forms.Label
     Friend WithEvents nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu As System.Windows.Forms.NumericUpDown
-    Friend WithEvents lbAnakLakiLakiDariSaudaraLakiLakiYangSeayahSeibu As System.Windows.Forms.Label
+    Friend WithEvents lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu As System.Windows.Forms.Label
     Friend WithEvents nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah As System.Windows.Forms.NumericUpDown
-    Friend WithEvents lbAnakLakiLakiDariSaudaraLakiLakiYangSeayah As System.Windows.Forms.Label
+    Friend WithEvents lbAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah As System.Windows.Forms.Label
     Friend WithEvents nudMutiqMutiqah As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbMutiqMutiqah As System.Windows.Forms.Label
     Friend WithEvents nudKerabatIbuYangLain As System.Windows.Forms.NumericUpDown

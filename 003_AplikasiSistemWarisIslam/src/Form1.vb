@@ -1,5 +1,3 @@
-Imports System.Drawing.Drawing2D
-
 Public Class Form1
     ''' <summary>
     ''' Paint skips the tree until Shown sets this. Nothing here invalidates Panel2, so the lines
@@ -10,7 +8,7 @@ Public Class Form1
     ''' Two controls whose vertical centres differ by at most this many pixels are joined by one
     ''' straight line instead of an elbow.
     ''' </summary>
-    Dim heightControlTolerantion As Single = 10
+    Dim heightControlTolerance As Single = 10
 
     ''' <summary>
     ''' Every control passed must be a direct child of Panel2, because Top and Left are relative to
@@ -19,29 +17,29 @@ Public Class Form1
     Private Sub SplitContainer1_Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles SplitContainer1.Panel2.Paint
         If isDrawPanel = True Then
             Dim g As Graphics = e.Graphics
-            SDrawHierarchyLine(g, lbPewaris, nudAnakLakiLaki)
-            SDrawHierarchyLine(g, lbPewaris, nudAnakPerempuan)
-            SDrawHierarchyLine(g, lbAnakLakiLaki, nudCucuLakiLakinudAnakLakiLaki)
-            SDrawHierarchyLine(g, lbAnakLakiLaki, nudCucuPerempuanDariAnakLakiLaki)
-            SDrawHierarchyLine(g, lbPewaris, gbSuamiAtauIstri)
-            SDrawHierarchyLine(g, lbPewaris, lbAyah)
-            SDrawHierarchyLine(g, lbPewaris, lbIbu)
-            SDrawHierarchyLine(g, nudAyah, lbKakekDariAyah)
-            SDrawHierarchyLine(g, nudAyah, lbNenekDariAyah)
-            SDrawHierarchyLine(g, nudIbu, lbKakekDariIbu)
-            SDrawHierarchyLine(g, nudIbu, lbNenekDariIbu)
-            SDrawHierarchyLine(g, lbSaudaraLakiLakiSeayahSeibu, lbPewaris)
-            SDrawHierarchyLine(g, lbSaudaraPerempuanSeayahSeibu, lbPewaris)
-            SDrawHierarchyLine(g, nudSaudaraLakiLakiSeayah, lbPewaris)
-            SDrawHierarchyLine(g, nudSaudaraPerempuanSeayah, lbPewaris)
-            SDrawHierarchyLine(g, lbPewaris, nudSaudaraLakiLakiAtauPerempuanSeibu)
-            SDrawHierarchyLine(g, lbSaudaraLakiLakiSeayahSeibu, nudAnakLakiLakiDariSaudaraLakiLakiSeayahSeibu)
-            SDrawHierarchyLine(g, lbSaudaraLakiLakiSeayah, nudAnakLakiLakiDariSaudaraLakiLakiSeayah)
-            SDrawHierarchyLine(g, nudAyah, nudSaudaraLakiLakiAyahYangSeayahSeibu)
-            SDrawHierarchyLine(g, nudAyah, nudSaudaraLakiLakiAyahYangSeayah)
-            SDrawHierarchyLine(g, nudSaudaraLakiLakiAyahYangSeayahSeibu, nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu)
-            SDrawHierarchyLine(g, lbSaudaraLakiLakiAyahYangSeayah, nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah)
-            SDrawHierarchyLine(g, nudIbu, nudKerabatIbuYangLain)
+            DrawHierarchyLine(g, lbPewaris, nudAnakLakiLaki)
+            DrawHierarchyLine(g, lbPewaris, nudAnakPerempuan)
+            DrawHierarchyLine(g, lbAnakLakiLaki, nudCucuLakiLakiDariAnakLakiLaki)
+            DrawHierarchyLine(g, lbAnakLakiLaki, nudCucuPerempuanDariAnakLakiLaki)
+            DrawHierarchyLine(g, lbPewaris, gbSuamiAtauIstri)
+            DrawHierarchyLine(g, lbPewaris, lbAyah)
+            DrawHierarchyLine(g, lbPewaris, lbIbu)
+            DrawHierarchyLine(g, nudAyah, lbKakekDariAyah)
+            DrawHierarchyLine(g, nudAyah, lbNenekDariAyah)
+            DrawHierarchyLine(g, nudIbu, lbKakekDariIbu)
+            DrawHierarchyLine(g, nudIbu, lbNenekDariIbu)
+            DrawHierarchyLine(g, lbSaudaraLakiLakiSeayahSeibu, lbPewaris)
+            DrawHierarchyLine(g, lbSaudaraPerempuanSeayahSeibu, lbPewaris)
+            DrawHierarchyLine(g, nudSaudaraLakiLakiSeayah, lbPewaris)
+            DrawHierarchyLine(g, nudSaudaraPerempuanSeayah, lbPewaris)
+            DrawHierarchyLine(g, lbPewaris, nudSaudaraLakiLakiAtauPerempuanSeibu)
+            DrawHierarchyLine(g, lbSaudaraLakiLakiSeayahSeibu, nudAnakLakiLakiDariSaudaraLakiLakiSeayahSeibu)
+            DrawHierarchyLine(g, lbSaudaraLakiLakiSeayah, nudAnakLakiLakiDariSaudaraLakiLakiSeayah)
+            DrawHierarchyLine(g, nudAyah, nudSaudaraLakiLakiAyahYangSeayahSeibu)
+            DrawHierarchyLine(g, nudAyah, nudSaudaraLakiLakiAyahYangSeayah)
+            DrawHierarchyLine(g, nudSaudaraLakiLakiAyahYangSeayahSeibu, nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayahSeibu)
+            DrawHierarchyLine(g, lbSaudaraLakiLakiAyahYangSeayah, nudAnakLakiLakiDariSaudaraLakiLakiAyahYangSeayah)
+            DrawHierarchyLine(g, nudIbu, nudKerabatIbuYangLain)
         End If
     End Sub
 
@@ -56,13 +54,12 @@ Public Class Form1
     ''' <summary>
     ''' Argument order matters: stubs start at control1 and end at control2's top edge.
     ''' </summary>
-    Private Sub SDrawHierarchyLine(g As Graphics, control1 As Control, control2 As Control)
+    Private Sub DrawHierarchyLine(g As Graphics, control1 As Control, control2 As Control)
         Dim pen As New Pen(Color.Black, 1)
-        Dim penDash As New Pen(Color.Black, 1) With {.DashStyle = DashStyle.Dash}
 
         ' Example: lbPewaris centre 200+13/2=206.5 and gbSuamiAtauIstri centre 188+36/2=206 differ
         ' by 0.5, so they get a horizontal line.
-        If Math.Abs(CSng((control1.Top + control1.Bottom) / 2) - CSng((control2.Top + control2.Bottom) / 2)) <= heightControlTolerantion Then     ' garis horizontal
+        If Math.Abs(CSng((control1.Top + control1.Bottom) / 2) - CSng((control2.Top + control2.Bottom) / 2)) <= heightControlTolerance Then     ' garis horizontal
 
             ' That pair takes the else branch: 14-287 is negative, so the line runs from
             ' lbPewaris.Left to the group box's Right.
@@ -83,7 +80,6 @@ Public Class Form1
 
         End If
         pen.Dispose()
-        penDash.Dispose()
 
     End Sub
 

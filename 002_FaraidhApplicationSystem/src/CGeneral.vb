@@ -363,8 +363,8 @@ Public Class CGeneral
         ''' The two lists run in parallel. Add and Clear always touch both, so an index reads a
         ''' matching pair, and Count, taken from the first list, holds for both.
         ''' </summary>
-        Private str1 As New ArrayList
-        Private str2 As New ArrayList
+        Private FirstValues As New ArrayList
+        Private SecondValues As New ArrayList
         ''' <summary>
         ''' FORMAT: ADD(FirstValue,SecondValue)
         ''' </summary>
@@ -372,12 +372,12 @@ Public Class CGeneral
         ''' <param name="SecondValue"></param>
         ''' <remarks></remarks>
         Public Sub Add(ByVal FirstValue As String, ByVal SecondValue As String)
-            str1.Add(FirstValue)
-            str2.Add(SecondValue)
+            FirstValues.Add(FirstValue)
+            SecondValues.Add(SecondValue)
         End Sub
         Public Sub Clear()
-            str1.Clear()
-            str2.Clear()
+            FirstValues.Clear()
+            SecondValues.Clear()
         End Sub
         ''' <summary>
         ''' FORMAT: Item1("0")
@@ -391,7 +391,7 @@ Public Class CGeneral
                 ' Index is a numeric string converted with CInt, so "0" reads the first pair, and
                 ' text that is not a number raises an InvalidCastException. As the Default
                 ' property, list("0") reads this value.
-                Return (str1.Item(CInt(Index)))
+                Return (FirstValues.Item(CInt(Index)))
             End Get
         End Property
         ''' <summary>
@@ -403,12 +403,12 @@ Public Class CGeneral
         ''' <remarks></remarks>
         Public ReadOnly Property Item2(ByVal Index As String) As String
             Get
-                Return (str2.Item(CInt(Index)))
+                Return (SecondValues.Item(CInt(Index)))
             End Get
         End Property
         Public ReadOnly Property Count()
             Get
-                Return str1.Count
+                Return FirstValues.Count
             End Get
         End Property
     End Class
@@ -416,10 +416,8 @@ Public Class CGeneral
         Get
             'always generate random number for production
             Dim rnd As New Random()
-            Dim numm As Integer
             ' Next() returns a value from 0 up to, but not including, Int32.MaxValue.
-            numm = rnd.Next()
-            Return numm
+            Return rnd.Next()
         End Get
     End Property
     Public Shared Function NilaiIntegerTerdekatAtas(ByVal Inputx As Long) As Long
@@ -461,7 +459,7 @@ Public Class CGeneral
 #Region "Structure Part"
         ''' <summary>
         ''' Rational can be changed through its Numerator and Denominator setters. Negate and
-        ''' GreatestCommonDenominator write into their arguments, while the arithmetic methods
+        ''' GetCommonDenominator write into their arguments, while the arithmetic methods
         ''' return new reduced objects.
         ''' </summary>
         Private Structure RationalStructure
@@ -584,7 +582,7 @@ Public Class CGeneral
         ''' <param name="RationalValue2"></param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Shared Function GreatestCommonDenominator(ByVal RationalValue1 As Rational, ByVal RationalValue2 As Rational) As Integer
+        Public Shared Function GetCommonDenominator(ByVal RationalValue1 As Rational, ByVal RationalValue2 As Rational) As Integer
             ' This returns a common denominator, not always the least one. It is the larger
             ' denominator when one divides the other, otherwise their product. For 1/4 and 1/6 it
             ' gives 24, not 12, and Add and Subtract leave the reduction to Simplify. A Nothing
@@ -683,24 +681,24 @@ Public Class CGeneral
             RationalIsNegative = IsNegative(RationalValue)
 
             NewMinimumValue = 0
-            Dim NominatorValue As Integer
-            NominatorValue = Math.Abs(RationalValue.Numerator) '2/5 --> 2
+            Dim NumeratorValue As Integer
+            NumeratorValue = Math.Abs(RationalValue.Numerator) '2/5 --> 2
             Dim DenominatorValue As Integer
             DenominatorValue = Math.Abs(RationalValue.Denominator) '2/5 --> 5
 
-            If (NominatorValue <= DenominatorValue) Then
-                NewMinimumValue = NominatorValue
+            If (NumeratorValue <= DenominatorValue) Then
+                NewMinimumValue = NumeratorValue
             Else
                 NewMinimumValue = DenominatorValue 'new minimum value is the decrease of rational value into very small as possible
             End If
-            If (IsDivided(NominatorValue, DenominatorValue)) Then
+            If (IsDivided(NumeratorValue, DenominatorValue)) Then
                 ' / yields a Double here, but the divisibility test above makes the quotient exact
                 ' before it goes back into the Integer.
-                NominatorValue = NominatorValue / DenominatorValue
-                DenominatorValue = CInt(1)
-            ElseIf (IsDivided(DenominatorValue, NominatorValue)) Then
-                DenominatorValue = DenominatorValue / NominatorValue
-                NominatorValue = CInt(1)
+                NumeratorValue = NumeratorValue / DenominatorValue
+                DenominatorValue = 1
+            ElseIf (IsDivided(DenominatorValue, NumeratorValue)) Then
+                DenominatorValue = DenominatorValue / NumeratorValue
+                NumeratorValue = 1
             Else
                 'The Best__Common_Denominator:
                 Dim Divisor As Integer = 2
@@ -709,13 +707,13 @@ Public Class CGeneral
                 ' divisor completely, so later composite divisors find nothing left and the result
                 ' is in lowest terms: 12/18 becomes 6/9 at 2, then 2/3 at 3.
                 For Divisor = 2 To NewMinimumValue
-                    While (IsDivided(NominatorValue, Divisor)) AndAlso (IsDivided(DenominatorValue, Divisor))
-                        NominatorValue = (NominatorValue) / (Divisor)
+                    While (IsDivided(NumeratorValue, Divisor)) AndAlso (IsDivided(DenominatorValue, Divisor))
+                        NumeratorValue = (NumeratorValue) / (Divisor)
                         DenominatorValue = (DenominatorValue) / (Divisor)
                     End While
 
-                    If (NominatorValue <= DenominatorValue) Then
-                        NewMinimumValue = NominatorValue
+                    If (NumeratorValue <= DenominatorValue) Then
+                        NewMinimumValue = NumeratorValue
                     Else
                         NewMinimumValue = DenominatorValue
                     End If
@@ -726,15 +724,15 @@ Public Class CGeneral
             '//--Create a new simplified rational value
 
             Dim RationalValueX As Rational
-            RationalValueX = New Rational(CInt(1), CInt(1))
+            RationalValueX = New Rational(1, 1)
 
 
             'new rational value with the val value is smaller than previous one
 
             If (RationalIsNegative) Then
-                RationalValueX.Numerator = (CInt(0) - NominatorValue)
+                RationalValueX.Numerator = -NumeratorValue
             Else
-                RationalValueX.Numerator = (CInt(NominatorValue))
+                RationalValueX.Numerator = NumeratorValue
             End If
 
 
@@ -798,7 +796,7 @@ Public Class CGeneral
             If RationalValue2 Is Nothing Then RationalValue2 = Rational.Zero
 
             Dim CommonDenominator As Integer
-            CommonDenominator = GreatestCommonDenominator(RationalValue1, RationalValue2)
+            CommonDenominator = GetCommonDenominator(RationalValue1, RationalValue2)
             Dim RationalValue3 As New Rational(1, 1)
             ' The / operator yields a Double, but the division is exact because CommonDenominator
             ' is a multiple of each denominator. For 1/4 + 1/6 the common denominator is 24,
@@ -821,7 +819,7 @@ Public Class CGeneral
             If RationalValue2 Is Nothing Then RationalValue2 = Rational.Zero
 
             Dim CommonDenominator As Integer
-            CommonDenominator = GreatestCommonDenominator(RationalValue1, RationalValue2)
+            CommonDenominator = GetCommonDenominator(RationalValue1, RationalValue2)
             Dim RationalValue3 As New Rational(1, 1)
             RationalValue3.Numerator = ((RationalValue1.Numerator * CommonDenominator) / (RationalValue1.Denominator)) - ((RationalValue2.Numerator * CommonDenominator) / (RationalValue2.Denominator))
             RationalValue3.Denominator = CommonDenominator
@@ -1051,8 +1049,8 @@ Public Class CGeneral
             ' A negative denominator is moved onto the numerator, so "1/-2" is stored as -1/2. The
             ' fraction is not reduced.
             If (X.Denominator < 0) Then
-                X.Numerator = CInt(0) - X.Numerator
-                X.Denominator = CInt(0) - X.Denominator
+                X.Numerator = 0 - X.Numerator
+                X.Denominator = 0 - X.Denominator
             End If
             Return (X)
 

@@ -99,8 +99,14 @@ Public Module FasHelper
         onLinkClicked.Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
     End Sub
 
-    Public Sub Click(ByVal control As Control)
-        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        onClick.Invoke(control, {EventArgs.Empty})
+    ''' <summary>
+    ''' Presses and releases the left button over the control's top-left corner, through the
+    ''' messages its window receives.
+    ''' </summary>
+    Public Sub MouseClick(ByVal control As Control)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        wndProc.Invoke(control, {Message.Create(control.Handle, &H201, New IntPtr(1), New IntPtr(&H20002))})
+        wndProc.Invoke(control, {Message.Create(control.Handle, &H202, IntPtr.Zero, New IntPtr(&H20002))})
+        Application.DoEvents()
     End Sub
 End Module

@@ -90,11 +90,13 @@ Public Class FasJobTests
         Calculate(form, 1, 1)
         Dim link = form.pnResultText.Controls.OfType(Of UCResultText)().First().txtResult.Controls.OfType(Of LinkLabel)().First()
         Assert.Contains("QS An-Nisa (4) ayat 11: bagian anak", link.Text)
-        Click(link)
+        ' The window that the click opens repaints the numbers before the link's mouse-up ends.
+        MouseClick(link)
         Assert.Contains("bagian anak laki-laki sama dengan bagian dua anak perempuan", OpenForm(Of FormToolTip)().txtText.Text)
         OpenForm(Of FormToolTip)().Close()
         ' Painting the numbers again puts new links in place of the old, which are freed.
         form.pnResultText.Controls.OfType(Of UCResultText)().First().pbNumber.Refresh()
+        Application.DoEvents()
         Assert.True(link.IsDisposed)
         form.Close()
     End Sub

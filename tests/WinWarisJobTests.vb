@@ -56,7 +56,7 @@ Public Class WinWarisJobTests
         Dim links = result.pnResultText.Controls.OfType(Of UCResultText)().First().txtResult.Controls.OfType(Of LinkLabel)().ToList()
         ' The grandson's row cites dalils 12, 3 and 4.
         Dim ijma = links.First(Function(l) l.Text.Contains("Ijma' sahabat: cucu dari anak laki-laki menempati kedudukan anak"))
-        Click(ijma)
+        MouseClick(ijma)
         Assert.Contains("cucu dari anak laki-laki (dan keturunan laki-laki di bawahnya) mewarisi seperti anak", OpenForm(Of FormToolTip)().txtText.Text)
         OpenForm(Of FormToolTip)().Close()
         result.Close()

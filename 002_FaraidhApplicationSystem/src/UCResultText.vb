@@ -80,11 +80,11 @@ Public Class UCResultText
     ''' </summary>
     Private Sub DrawLink(ByVal FirstLine As Integer, ByVal FirstIndex As Integer)
 
-        ' Drops labels from the previous paint, and frees them, so they don't pile up.
-        For Each oldLink As Control In txtResult.Controls.Cast(Of Control)().ToList()
-            oldLink.Dispose()
-        Next
+        ' Drops labels from the previous paint, and frees them once the current message is done, so
+        ' they don't pile up; a click on a link brings this paint about while its mouse-up still runs.
+        Dim oldLinks = txtResult.Controls.Cast(Of Control)().ToList()
         txtResult.Controls.Clear()
+        BeginInvoke(New MethodInvoker(Sub() oldLinks.ForEach(Sub(oldLink) oldLink.Dispose())))
         txtResult.Refresh()
         Dim f As Font = txtResult.Font
         Dim i = FirstIndex - 1

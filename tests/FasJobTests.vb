@@ -68,6 +68,16 @@ Public Class FasJobTests
     <Fact>
     Public Sub TheCalculationShowsTextTableAndChartChoice()
         Dim form = OpenFas()
+        ' A bequest as an amount over a third of the net estate, shown as "36.000.000", is refused.
+        form.nudJumlahHartaWaris.Value = 36000000
+        form.rbWasiatWaris2.Checked = True
+        form.nudJumlahWasiatWaris.Value = 15000000
+        Using d As New Dialogs()
+            Calculate(form, 1, 1)
+            Assert.Contains("Wasiat waris tidak boleh lebih dari 1/3", d.Texts.Single())
+        End Using
+        Assert.Empty(form.pnResultText.Controls.OfType(Of UCResultText)())
+        form.nudJumlahWasiatWaris.Value = 0
         form.nudJumlahHartaWaris.Value = 1200
         form.nudJumlahHutangPewaris.Value = 200
         Assert.Equal("1000", CGeneral.RemoveFormatNoprefix(form.lbJumlahHartaWarisBersih.Text).ToString())

@@ -135,7 +135,7 @@ Partial Public Class FormMain
                 Exit Function
             End If
             ' The amount limit is one third of the net estate, e.g. at most 3000 from 9000.
-            If IsNumeric(lbJumlahHartaWarisBersih.Text) AndAlso nudJumlahWasiatWaris.Value > 1 / 3 * RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) Then
+            If IsNumeric(RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text)) AndAlso nudJumlahWasiatWaris.Value > 1 / 3 * RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) Then
                 MsgBox("Wasiat waris tidak boleh lebih dari 1/3 bagian dari jumlah harta waris bersih!", MsgBoxStyle.Critical)
                 nudJumlahWasiatWaris.Select()
                 Exit Function

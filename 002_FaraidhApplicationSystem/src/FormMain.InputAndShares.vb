@@ -308,7 +308,7 @@ Partial Public Class FormMain
                     End If
                 End If
 
-                If IsNumeric(lbJumlahHartaWarisBersih.Text) Then
+                If IsNumeric(CGeneral.RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text)) Then
                     ' A fixed bequest is capped at a third of the net estate. For example, a net
                     ' of 9,000,000 allows at most 3,000,000.
                     If nudJumlahWasiatWaris.Value > (1 / 3) * CGeneral.RemoveFormatNoprefix(lbJumlahHartaWarisBersih.Text) Then
